@@ -27,7 +27,7 @@ Public Class frmGeneraModelliDaAnag
         ' Loads the whole recipient registry, ordered by codice fiscale, into the table bound to
         ' the grid.
         rs.Open("SELECT * FROM ANA_DESTINATARI ORDER BY DESTCF", Base, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
-        da.Fill(DataSetElenco, rs, "ANA_DESTINATARI")
+        RiempiDaRecordset(DataSetElenco, rs, "ANA_DESTINATARI")
 
         Cursor.Current = System.Windows.Forms.Cursors.Default()
         Enabled = True

@@ -29,7 +29,7 @@ Public Class frmRicerca
                 ' and lock 1 open a forward-only, read-only recordset, which is enough for a
                 ' one-time Fill.
                 RsTabella.Open("SELECT * FROM [AB_MODELLO] WHERE CodiceAZ='" & Replace(basModulo.CodAnaAzienda, "'", "''") & "'", basModulo.Base, 0, 1)
-                adapter.Fill(DS, RsTabella, "AB_MODELLO")
+                RiempiDaRecordset(DS, RsTabella, "AB_MODELLO")
                 GridControlRicerca.DataSource = DS
                 ' DataMember must match the table name given to Fill.
                 GridControlRicerca.DataMember = "AB_MODELLO"
@@ -52,7 +52,7 @@ Public Class frmRicerca
                 DS = New DataSet
                 ' Recipients are not filtered by company, unlike the saved declarations.
                 RsTabella.Open("SELECT * FROM [ANA_DESTINATARI] ORDER BY DESTCF", basModulo.Base, 0, 1)
-                adapter.Fill(DS, RsTabella, "ANA_DESTINATARI")
+                RiempiDaRecordset(DS, RsTabella, "ANA_DESTINATARI")
                 GridControlRicerca.DataSource = DS
                 GridControlRicerca.DataMember = "ANA_DESTINATARI"
                 GridViewRicerca.Columns("DESTCF").Caption = "C.F. Dest."

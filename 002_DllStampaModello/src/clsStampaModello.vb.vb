@@ -11,7 +11,7 @@ Public Class clsStampaModello
     ''' <summary>
     ''' The TEMP folder holds the single pages until they are merged.
     ''' </summary>
-    Dim StrTmp As String = Environment.GetEnvironmentVariable("TEMP")
+    Dim StrTmp As String = If(Environment.GetEnvironmentVariable("TEMP"), System.IO.Path.GetTempPath())
     Dim PathModelli As String = ""
     ''' <summary>
     ''' The list in this form is the queue of saved page files.
@@ -319,7 +319,7 @@ errore:
 
         PDFPrincipale = New PdfDocumentProcessor
 
-        For I = 1 To FrmL.lstvLista.Items.Count - 1
+        For I = 0 To FrmL.lstvLista.Items.Count - 1
             PDFPrincipale.AppendDocument(FrmL.lstvLista.Items(I).Text)
             System.Threading.Thread.Sleep(1000)
         Next

@@ -1,0 +1,4 @@
+Public Class frmAnagrafiche
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

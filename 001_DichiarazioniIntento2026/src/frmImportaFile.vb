@@ -1,0 +1,4 @@
+Public Class frmImportaFile
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

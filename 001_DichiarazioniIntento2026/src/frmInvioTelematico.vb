@@ -1,0 +1,4 @@
+Public Class frmInvioTelematico
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
