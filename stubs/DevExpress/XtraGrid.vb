@@ -37,6 +37,14 @@ Namespace XtraGrid
             End Set
         End Property
 
+        ''' <summary>A double-click handler may close the form: the grid's own work after it is then left out.</summary>
+        Protected Overrides Sub OnDoubleClick(ByVal e As EventArgs)
+            Try
+                MyBase.OnDoubleClick(e)
+            Catch ex As ObjectDisposedException When IsDisposed
+            End Try
+        End Sub
+
         Protected Overrides Sub OnDataBindingComplete(ByVal e As DataGridViewBindingCompleteEventArgs)
             If Vista IsNot Nothing Then Vista.Applica()
             MyBase.OnDataBindingComplete(e)
@@ -220,7 +228,12 @@ Namespace XtraGrid.Views.Grid
                 Return GridControl.Rows.Cast(Of DataGridViewRow)().
                     Where(Function(r) Object.Equals(r.Cells(Selettore).Value, True)).Select(Function(r) r.Index).ToArray()
             End If
-            Return GridControl.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
+            Dim Selezionate = GridControl.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
+            ' The focused row, the first one until another is chosen, counts as selected.
+            If Selezionate.Length = 0 AndAlso GridControl.Rows.Count > 0 Then
+                Return {If(GridControl.CurrentRow Is Nothing, 0, GridControl.CurrentRow.Index)}
+            End If
+            Return Selezionate
         End Function
 
         Public ReadOnly Property SelectedRowsCount As Integer
