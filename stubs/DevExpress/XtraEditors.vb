@@ -20,10 +20,29 @@ Namespace XtraEditors
         Public ReadOnly Property IconOptions As New ImageOptions
         Public ReadOnly Property Appearance As New AppearanceObject
 
+        Private EliminaDopoDialogo As Boolean
+
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             If Appearance.Options.UseBackColor Then BackColor = Appearance.BackColor
             MyBase.OnLoad(e)
         End Sub
+
+        ' Mono's modal loop waits for the end of the program when a dialog is disposed from its own
+        ' handlers; the dialog is then closed, and disposed when ShowDialog returns.
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Not IsDisposed Then
+                EliminaDopoDialogo = True
+                Close()
+                Exit Sub
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim Esito = MyBase.ShowDialog()
+            If EliminaDopoDialogo Then Dispose()
+            Return Esito
+        End Function
     End Class
 
     Public Class GroupControl

@@ -80,6 +80,40 @@ Public Module Ambiente
         Return basModulo.CodAnaAzienda
     End Function
 
+    ''' <summary>A complete declaration of the company stored in AB_MODELLO; returns its ID.</summary>
+    Public Function NuovaDichiarazione(ByVal CodiceAz As String, ByVal Numero As String, Optional ByVal DESTCF As String = "RSSMRA85T10A562S",
+                                       Optional ByVal Cognome As String = "ROSSI", Optional ByVal Denominazione As String = "",
+                                       Optional ByVal Importo As Double = 1000, Optional ByVal Dogana As Boolean = False) As Long
+        Dim Valori As New Dictionary(Of String, Object) From {
+            {"CodiceAz", CodiceAz}, {"NUMERO", Numero}, {"ANNO", 2026}, {"DATACREAZIONEMOD", Date.Today}, {"INTEGRATIVA", False},
+            {"PROTOCOLLO1", ""}, {"PROTOCOLLO2", ""}, {"ACQUISTI", Not Dogana}, {"IMPORTAZIONI", Dogana}, {"ANNODICHIARAZIONE", "2026"},
+            {"DESCRIZIONEMERCE", "MATERIE PRIME"}, {"IMPOPERAZIONE", 0}, {"IMPFINOACONCORRENZA", Importo}, {"PERIODODA", ""},
+            {"PERIODOA", ""}, {"DOGANA", Dogana}, {"DESTCF", If(Dogana, "", DESTCF)}, {"DESTPIVA", If(Dogana, "", "01234567897")},
+            {"DESTCOGNOME", If(Dogana, "", Cognome)}, {"DESTNOME", If(Dogana OrElse Cognome = "", "", "MARIO")},
+            {"DESTDENOMINAZIONE", Denominazione}, {"DESTSESSO", If(Dogana OrElse Cognome = "", "", "M")}, {"TIPOPLAFON", "1"},
+            {"DICIVAPRESENTATA", False}, {"ESPORTAZIONI", True}, {"CESSIONIINTRA", False}, {"CESSIONISANMARINO", False},
+            {"OPASSIMILATE", False}, {"OPSTRAORDINARIE", False}, {"FIRMA", True}, {"DATAFIRMA", "15/12/2026"}, {"FIRMAST", ""},
+            {"FIRMASTINT", ""}, {"IMPEGNO", False}, {"DATAIMPEGNO", ""}, {"TIPO_IMPEGNO", "1"}, {"POST0103", False},
+            {"INVIATO", False}, {"Anomalia", False}}
+        Dim Rs As New ADODB.Recordset
+        Rs.Open("SELECT * FROM AB_MODELLO", basModulo.Base, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Rs.AddNew()
+        For Each Valore In Valori
+            Rs.Fields(Valore.Key).Value = Valore.Value
+        Next
+        Dim ID = CLng(Rs.Fields("ID").Value)
+        Rs.Update()
+        Rs.Close()
+        Return ID
+    End Function
+
+    ''' <summary>Clicks the ribbon's button for the bar item of the form.</summary>
+    Public Sub ClicRibbon(ByVal Modulo As Form, ByVal Voce As String)
+        Dim Ribbon = Modulo.Controls.OfType(Of DevExpress.XtraBars.Ribbon.RibbonControl)().Single()
+        CType(Ribbon, ToolStrip).Items.Cast(Of ToolStripItem)().Single(Function(b) b.Name = Voce).PerformClick()
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>The rows of a query on the program's archive, each as field name to value.</summary>
     Public Function Righe(ByVal Sql As String) As List(Of Dictionary(Of String, Object))
         Dim Elenco As New List(Of Dictionary(Of String, Object))
@@ -130,9 +164,15 @@ Public Module Ambiente
     ''' <summary>Clicks a button of a shown form by its name.</summary>
     Public Sub Clicca(ByVal Modulo As Form, ByVal Nome As String)
         Dim Pulsante = CType(Membro(Modulo, Nome), Button)
-        Assert.True(Pulsante.Enabled, Nome & " è disabilitato")
+        Assert.True(Pulsante.Enabled AndAlso Pulsante.Visible, Nome & " non è visibile o è disabilitato")
         Pulsante.PerformClick()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Makes a row of a grid the current and selected one, as a click on it does.</summary>
+    Public Sub Seleziona(ByVal Griglia As DataGridView, ByVal Riga As Integer)
+        Griglia.CurrentCell = Griglia.Rows(Riga).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        Griglia.Rows(Riga).Selected = True
     End Sub
 
     ''' <summary>The open form of the type, if any.</summary>
@@ -164,6 +204,7 @@ Public Class Dialoghi
     Private ReadOnly Risposte As New Queue(Of String)
     Private ReadOnly Gestori As New List(Of Tuple(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly Gestiti As New HashSet(Of Form)
+    Private ReadOnly Visti As New Dictionary(Of Form, Integer)
     Private WithEvents Orologio As New System.Windows.Forms.Timer With {.Interval = 50}
 
     Public Sub New(ParamArray Risposte As String())
@@ -191,6 +232,9 @@ Public Class Dialoghi
     Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles Orologio.Tick
         For Each Modulo In Application.OpenForms.Cast(Of Form)().ToList()
             If Modulo.IsDisposed OrElse Not Modulo.Visible OrElse Gestiti.Contains(Modulo) Then Continue For
+            ' A dialog is answered once its modal loop runs, a few ticks after it shows.
+            Visti(Modulo) = If(Visti.ContainsKey(Modulo), Visti(Modulo), 0) + 1
+            If Visti(Modulo) < 3 Then Continue For
             If Modulo.GetType().Name = "MessageBoxForm" Then
                 Gestiti.Add(Modulo)
                 Dim Testo = Modulo.Text & ": " & String.Join(" ", Modulo.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
@@ -201,15 +245,20 @@ Public Class Dialoghi
                 If Modulo.Text = "Gestione errore" Then
                     Errori.Add(Testo)
                     Risposta = "Yes"
-                ElseIf Risposte.Count > 0 Then
-                    Risposta = Risposte.Dequeue()
                 ElseIf Pulsanti.Count = 1 Then
                     Risposta = Pulsanti(0).Text
+                ElseIf Risposte.Count > 0 Then
+                    Risposta = Risposte.Dequeue()
                 Else
                     Errori.Add("Senza risposta: " & Testo)
                     Risposta = If(Pulsanti.Any(Function(p) p.Text = "Cancel"), "Cancel", "No")
                 End If
-                Pulsanti.First(Function(p) p.Text = Risposta).PerformClick()
+                Dim Pulsante = Pulsanti.FirstOrDefault(Function(p) p.Text = Risposta)
+                If Pulsante Is Nothing Then
+                    Errori.Add("Risposta " & Risposta & " assente: " & Testo)
+                    Pulsante = Pulsanti.Last()
+                End If
+                Pulsante.PerformClick()
             Else
                 For Each Gestore In Gestori
                     If Gestore.Item1.Invoke(Modulo) Then
@@ -235,6 +284,44 @@ Public Class Dialoghi
     Public Sub Dispose() Implements IDisposable.Dispose
         Orologio.Stop()
         Orologio.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>
+''' A stand-in for the system's opener xdg-open, first on PATH while it lives, that writes down
+''' what it is asked to open.
+''' </summary>
+Public Class Apritore
+    Implements IDisposable
+
+    Private ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "apritore-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Registro As String = Path.Combine(Cartella, "aperti.txt")
+    Private ReadOnly PercorsoPrima As String = Environment.GetEnvironmentVariable("PATH")
+
+    Public Sub New()
+        Directory.CreateDirectory(Cartella)
+        Dim Script = Path.Combine(Cartella, "xdg-open")
+        File.WriteAllText(Script, "#!/bin/sh" & vbLf & "echo ""$1"" >> " & Registro & vbLf)
+        Process.Start("chmod", "+x " & Script).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", Cartella & ":" & PercorsoPrima)
+    End Sub
+
+    ''' <summary>What was opened, once Quanti things have been.</summary>
+    Public Function Aperti(ByVal Quanti As Integer) As String()
+        Dim Fine = DateTime.Now.AddSeconds(20)
+        Do
+            Dim Righe = If(File.Exists(Registro), File.ReadAllLines(Registro), New String() {})
+            If Righe.Length >= Quanti Then Return Righe
+            If DateTime.Now > Fine Then Throw New TimeoutException("Aperti " & Righe.Length & " invece di " & Quanti)
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("PATH", PercorsoPrima)
+        Directory.Delete(Cartella, True)
     End Sub
 
 End Class

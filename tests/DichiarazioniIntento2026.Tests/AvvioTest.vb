@@ -82,35 +82,21 @@ Public Class AvvioTest
 
     <Fact>
     Public Sub IstruzioniEHelp_SiApronoConLApritoreDiSistema()
-        Dim Cartella = Path.Combine(Path.GetTempPath(), "apritore-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Cartella)
-        Dim Registro = Path.Combine(Cartella, "aperti.txt")
-        File.WriteAllText(Path.Combine(Cartella, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> " & Registro & vbLf)
-        Esegui("chmod", "+x " & Path.Combine(Cartella, "xdg-open"))
-        Dim Percorso = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", Cartella & ":" & Percorso)
-        Try
-            SuUi(Sub()
-                     Using D As New Dialoghi()
-                         NuovoArchivio()
-                         Dim Elenco = Mostra(Of frmInputAzienda)()
+        SuUi(Sub()
+                 Using A As New Apritore(), D As New Dialoghi()
+                     NuovoArchivio()
+                     Dim Elenco = Mostra(Of frmInputAzienda)()
 
-                         Clicca(Elenco, "cmdIstruzioni_Ministeriali")
-                         D.Attendi(Function() File.Exists(Registro))
-                         Dim Istruzioni = File.ReadAllLines(Registro)(0)
-                         Assert.EndsWith("/Modelli/Pagine/Istruzioni_DI_2026.pdf", Istruzioni)
-                         Assert.True(File.Exists(Istruzioni))
+                     Clicca(Elenco, "cmdIstruzioni_Ministeriali")
+                     Dim Istruzioni = A.Aperti(1)(0)
+                     Assert.EndsWith("/Modelli/Pagine/Istruzioni_DI_2026.pdf", Istruzioni)
+                     Assert.True(File.Exists(Istruzioni))
 
-                         Clicca(Elenco, "cmdHelp")
-                         D.Attendi(Function() File.ReadAllLines(Registro).Length = 2)
-                         Assert.Equal("https://www.zallafen.it/prodotti/di/manuale.aspx", File.ReadAllLines(Registro)(1))
-                         Assert.Empty(D.Errori)
-                     End Using
-                 End Sub)
-        Finally
-            Environment.SetEnvironmentVariable("PATH", Percorso)
-            Directory.Delete(Cartella, True)
-        End Try
+                     Clicca(Elenco, "cmdHelp")
+                     Assert.Equal("https://www.zallafen.it/prodotti/di/manuale.aspx", A.Aperti(2)(1))
+                     Assert.Empty(D.Errori)
+                 End Using
+             End Sub)
     End Sub
 
 End Class

@@ -14,7 +14,7 @@ Public Class AziendeTest
                  NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
                  Dim Codice = NuovaAzienda("RSSMRA85T10A562S", "ROSSI", "MARIO")
                  Dim Elenco = Mostra(Of frmInputAzienda)()
-                 CType(Membro(Elenco, "GridControlAziende"), DataGridView).Rows(1).Selected = True
+                 Seleziona(CType(Membro(Elenco, "GridControlAziende"), DataGridView), 1)
 
                  Clicca(Elenco, "cmdGestioneModello")
 
