@@ -72,7 +72,10 @@ Namespace Pdf
             End Using
         End Sub
 
+        ''' <summary>Saved uncompressed: the Deflate streams PDFsharp writes under Mono come out truncated.</summary>
         Public Sub SaveDocument(ByVal Percorso As String, ByVal Staccato As Boolean)
+            Documento.Options.NoCompression = True
+            Documento.Options.CompressContentStreams = False
             Documento.Save(Percorso)
         End Sub
     End Class
