@@ -175,6 +175,12 @@ Public Module Ambiente
         Griglia.Rows(Riga).Selected = True
     End Sub
 
+    ''' <summary>Chooses a file in Mono's file dialog, as a user types its name and confirms.</summary>
+    Public Sub ScegliFile(ByVal Dialogo As Form, ByVal Percorso As String)
+        Dialogo.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Percorso
+        Dialogo.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+    End Sub
+
     ''' <summary>The open form of the type, if any.</summary>
     Public Function Aperto(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) Not f.IsDisposed)
@@ -205,6 +211,8 @@ Public Class Dialoghi
     Private ReadOnly Gestori As New List(Of Tuple(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly Gestiti As New HashSet(Of Form)
     Private ReadOnly Visti As New Dictionary(Of Form, Integer)
+    ''' <summary>The first failure of a dialog's action, thrown again when the helper is disposed.</summary>
+    Private Eccezione As Exception
     Private WithEvents Orologio As New System.Windows.Forms.Timer With {.Interval = 50}
 
     Public Sub New(ParamArray Risposte As String())
@@ -263,7 +271,16 @@ Public Class Dialoghi
                 For Each Gestore In Gestori
                     If Gestore.Item1.Invoke(Modulo) Then
                         Gestiti.Add(Modulo)
-                        Gestore.Item2.Invoke(Modulo)
+                        ' Posted, so that the dialogs it opens are answered by later ticks.
+                        Dim Azione = Gestore.Item2
+                        Modulo.BeginInvoke(New Action(Sub()
+                                                          Try
+                                                              Azione.Invoke(Modulo)
+                                                          Catch ex As Exception
+                                                              If Eccezione Is Nothing Then Eccezione = ex
+                                                              Modulo.Close()
+                                                          End Try
+                                                      End Sub))
                         Exit For
                     End If
                 Next
@@ -284,6 +301,7 @@ Public Class Dialoghi
     Public Sub Dispose() Implements IDisposable.Dispose
         Orologio.Stop()
         Orologio.Dispose()
+        If Eccezione IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Eccezione).Throw()
     End Sub
 
 End Class
