@@ -256,6 +256,16 @@ Namespace XtraGrid.Views.Grid
             End If
         End Sub
 
+        ''' <summary>Ends the edit of the current cell.</summary>
+        Public Sub CloseEditor()
+            GridControl.EndEdit()
+        End Sub
+
+        ''' <summary>Writes the current row's edits to its data row.</summary>
+        Public Sub UpdateCurrentRow()
+            If GridControl.DataSource IsNot Nothing Then GridControl.BindingContext(GridControl.DataSource, GridControl.DataMember).EndCurrentEdit()
+        End Sub
+
         Public Sub BestFitColumns()
             GridControl.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         End Sub
