@@ -27,6 +27,8 @@ Public Enum LockTypeEnum
 End Enum
 
 Public Enum DataTypeEnum
+    adInteger = 3
+    adBoolean = 11
     adVarWChar = 202
 End Enum
 
