@@ -17,6 +17,7 @@ Public Class frmImportaFile
     End Function
 
     Private Sub cmdImporta_Click(sender As Object, e As EventArgs) Handles cmdImporta.Click
+        OpenFileDialogTelematico.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
         If OpenFileDialogTelematico.ShowDialog() <> DialogResult.OK Then Exit Sub
         Importa(OpenFileDialogTelematico.FileName)
     End Sub

@@ -67,6 +67,7 @@ errori:
             MsgBox("Selezionare le dichiarazioni da inserire nel file.", vbExclamation, "Controllo")
             Exit Sub
         End If
+        SaveFileDialogTelematico.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
         If SaveFileDialogTelematico.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         Dim Scelte As New List(Of Long)
