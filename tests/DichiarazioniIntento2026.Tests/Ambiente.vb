@@ -194,6 +194,15 @@ Public Module Ambiente
         Return Modulo
     End Function
 
+    ''' <summary>The declaration ID in frmModello, as the program opens it; 0 a new one of the open company.</summary>
+    Public Function ApriDichiarazione(ByVal ID As Long) As frmModello
+        Dim Modulo As New frmModello
+        Modulo.RichiamaModelloEsistente(ID)
+        Modulo.Show()
+        Application.DoEvents()
+        Return Modulo
+    End Function
+
 End Module
 
 ''' <summary>

@@ -9,9 +9,7 @@ Public Class AnagraficheTest
                      NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
                      basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI VALUES ('VRDGPP80A01F205X', '01234567897', 'VERDI', 'GIUSEPPE', '', 'M')")
                      basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI VALUES ('BNCLRA70A41H501B', '01234567897', 'BIANCHI', 'LAURA', '', 'F')")
-                     Dim M As New frmModello
-                     M.RichiamaModelloEsistente(0)
-                     M.Show()
+                     Dim M = ApriDichiarazione(0)
 
                      ClicRibbon(M, "BarButtonItemAnagrafiche")
                      Dim A = Aperto(Of frmAnagrafiche)()

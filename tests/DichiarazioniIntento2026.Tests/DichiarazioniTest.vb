@@ -9,15 +9,6 @@ Public Class DichiarazioniTest
         Return CType(Membro(Modulo, Nome), CheckBox)
     End Function
 
-    ''' <summary>A new declaration of the open company, as the company form opens it.</summary>
-    Private Shared Function Nuova() As frmModello
-        Dim Modulo As New frmModello
-        Modulo.RichiamaModelloEsistente(0)
-        Modulo.Show()
-        Application.DoEvents()
-        Return Modulo
-    End Function
-
     ''' <summary>Fills a declaration that passes every check.</summary>
     Private Shared Sub Compila(ByVal M As frmModello)
         Testo(M, "txtDESTCF").Text = "RSSMRA85T10A562S"
@@ -79,7 +70,7 @@ Public Class DichiarazioniTest
                  Using D As New Dialoghi("Yes")
                      NuovoArchivio()
                      NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                     Dim M = Nuova()
+                     Dim M = ApriDichiarazione(0)
                      Compila(M)
                      M.Close()
                      Assert.Single(Righe("SELECT * FROM AB_MODELLO"))
@@ -95,9 +86,7 @@ Public Class DichiarazioniTest
                  NuovoArchivio()
                  Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
                  Dim ID = NuovaDichiarazione(Codice, "12", Cognome:="", Denominazione:="BETA SPA", Importo:=2500)
-                 Dim M As New frmModello
-                 M.RichiamaModelloEsistente(ID)
-                 M.Show()
+                 Dim M = ApriDichiarazione(ID)
 
                  Assert.Equal(CStr(ID), Testo(M, "lblID").Text)
                  Assert.Equal("12", Testo(M, "txtNUMERO").Text)
@@ -112,15 +101,15 @@ Public Class DichiarazioniTest
         SuUi(Sub()
                  NuovoArchivio()
                  Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                 Assert.Equal("1", Testo(Nuova(), "txtNUMERO").Text)
+                 Assert.Equal("1", Testo(ApriDichiarazione(0), "txtNUMERO").Text)
                  For Each Numero In {"3", "7", "A"}
                      NuovaDichiarazione(Codice, Numero)
                  Next
                  NuovaDichiarazione(NuovaAzienda("RSSMRA85T10A562S", "ROSSI", "MARIO"), "20")
                  basModulo.CodAnaAzienda = Codice
-                 Assert.Equal("8", Testo(Nuova(), "txtNUMERO").Text)
+                 Assert.Equal("8", Testo(ApriDichiarazione(0), "txtNUMERO").Text)
 
-                 Dim M = Nuova()
+                 Dim M = ApriDichiarazione(0)
                  Compila(M)
                  Testo(M, "txtNUMERO").Text = ""
                  Assert.True(CBool(Chiama(M, "ControllaDati")))
@@ -159,7 +148,7 @@ Public Class DichiarazioniTest
                  NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
                  For Each Caso In Casi
                      Using D As New Dialoghi("No")
-                         Dim M = Nuova()
+                         Dim M = ApriDichiarazione(0)
                          Compila(M)
                          Caso.Item1.Invoke(M)
                          Assert.False(CBool(Chiama(M, "ControllaDati")), Caso.Item2)
@@ -177,7 +166,7 @@ Public Class DichiarazioniTest
                  Using D As New Dialoghi("Yes", "Yes")
                      NuovoArchivio()
                      NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                     Dim M = Nuova()
+                     Dim M = ApriDichiarazione(0)
                      Compila(M)
                      Testo(M, "txtDESTCF").Text = "RSSMRA85T10A562T"
                      Spunta(M, "chkESPORTAZIONI").Checked = False
@@ -199,7 +188,7 @@ Public Class DichiarazioniTest
         SuUi(Sub()
                  NuovoArchivio()
                  NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                 Dim M = Nuova()
+                 Dim M = ApriDichiarazione(0)
                  Compila(M)
                  Testo(M, "txtDESTDENOMINAZIONE").Text = "BETA SPA"
                  Chiama(M, "Salva")
@@ -215,16 +204,14 @@ Public Class DichiarazioniTest
                  Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
                  basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI VALUES ('VRDGPP80A01F205X', '01234567897', 'VERDI', 'GIUSEPPE', '', 'M')")
 
-                 Dim M = Nuova()
+                 Dim M = ApriDichiarazione(0)
                  Testo(M, "txtDESTCF").Text = "VRDGPP80A01F205X"
                  Chiama(Testo(M, "txtDESTCF"), "OnLostFocus", EventArgs.Empty)
                  Assert.Equal("VERDI", Testo(M, "txtDESTCOGNOME").Text)
                  Assert.Equal("01234567897", Testo(M, "txtDESTPIVA").Text)
                  Assert.True(CType(Membro(M, "optSessoM"), RadioButton).Checked)
 
-                 Dim Salvata As New frmModello
-                 Salvata.RichiamaModelloEsistente(NuovaDichiarazione(Codice, "1"))
-                 Salvata.Show()
+                 Dim Salvata = ApriDichiarazione(NuovaDichiarazione(Codice, "1"))
                  Testo(Salvata, "txtDESTCF").Text = "VRDGPP80A01F205X"
                  Chiama(Testo(Salvata, "txtDESTCF"), "OnLostFocus", EventArgs.Empty)
                  Assert.Equal("ROSSI", Testo(Salvata, "txtDESTCOGNOME").Text)
@@ -236,7 +223,7 @@ Public Class DichiarazioniTest
         SuUi(Sub()
                  NuovoArchivio()
                  NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                 Dim M = Nuova()
+                 Dim M = ApriDichiarazione(0)
                  Compila(M)
 
                  CType(Membro(M, "optIMPORTAZIONI"), RadioButton).Checked = True
@@ -269,7 +256,7 @@ Public Class DichiarazioniTest
                      NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
                      basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI VALUES ('VRDGPP80A01F205X', '01234567897', 'VERDI', 'GIUSEPPE', '', 'M')")
                      D.Quando(Of frmRicerca)(Sub(r) Chiama(Membro(r, "GridControlRicerca"), "OnDoubleClick", EventArgs.Empty))
-                     Dim M = Nuova()
+                     Dim M = ApriDichiarazione(0)
                      Dim Schede = CType(Membro(M, "tabModello"), TabControl)
                      Schede.SelectedTab = Schede.TabPages("UiTabPageDichiarazione")
 
@@ -287,9 +274,7 @@ Public Class DichiarazioniTest
                  Using D As New Dialoghi("Yes")
                      NuovoArchivio()
                      Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                     Dim M As New frmModello
-                     M.RichiamaModelloEsistente(NuovaDichiarazione(Codice, "1"))
-                     M.Show()
+                     Dim M = ApriDichiarazione(NuovaDichiarazione(Codice, "1"))
 
                      ClicRibbon(M, "BarButtonItemElimina")
 
@@ -305,7 +290,7 @@ Public Class DichiarazioniTest
         SuUi(Sub()
                  NuovoArchivio()
                  NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                 Dim M = Nuova()
+                 Dim M = ApriDichiarazione(0)
                  Dim Ribbon = CType(M.Controls.OfType(Of DevExpress.XtraBars.Ribbon.RibbonControl)().Single(), ToolStrip)
                  Dim Nomi = Ribbon.Items.OfType(Of ToolStripButton)().Select(Function(b) b.Name).ToList()
                  Assert.Equal({"BarButtonItemAziende", "BarButtonItemElimina", "BarButtonItemPDF", "BarButtonItemSalva", "BarButtonItemTelematico",

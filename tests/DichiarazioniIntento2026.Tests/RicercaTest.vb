@@ -105,9 +105,7 @@ Public Class RicercaTest
                                                Next
                                                Clicca(f, "cmdOK")
                                            End Sub)
-                     Dim M As New frmModello
-                     M.RichiamaModelloEsistente(0)
-                     M.Show()
+                     Dim M = ApriDichiarazione(0)
 
                      ClicRibbon(M, "BarButtonItemInfo")
 

@@ -125,9 +125,7 @@ Public Class StampaTest
                  Using D As New Dialoghi()
                      NuovoArchivio()
                      Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                     Dim M As New frmModello
-                     M.RichiamaModelloEsistente(NuovaDichiarazione(Codice, "1"))
-                     M.Show()
+                     Dim M = ApriDichiarazione(NuovaDichiarazione(Codice, "1"))
 
                      ClicRibbon(M, "BarButtonItemPDF")
 

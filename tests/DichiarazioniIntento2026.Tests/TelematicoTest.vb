@@ -120,9 +120,7 @@ Public Class TelematicoTest
                  Using D As New Dialoghi("No")
                      NuovoArchivio()
                      Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                     Dim M As New frmModello
-                     M.RichiamaModelloEsistente(NuovaDichiarazione(Codice, "1"))
-                     M.Show()
+                     Dim M = ApriDichiarazione(NuovaDichiarazione(Codice, "1"))
 
                      ClicRibbon(M, "BarButtonItemTelematico")
 
