@@ -122,8 +122,8 @@ Public Class frmGeneraModelliDaAnag
             ' ControllaDatiAnomalia must run first: it sets the shared Anomalia field, which
             ' GeneraDichiarazione then writes into the record. A failed check does not stop the
             ' save; the declaration is stored with Anomalia set to True.
-            ControllaDatiAnomalia(DataRow("DESTCF"), DataRow("DESTPIVA"), DataRow("DESTCOGNOME"), DataRow("DESTNOME"), DataRow("DESTDENOMINAZIONE"), DESTSESSO)
-            GeneraDichiarazione(DataRow("DESTCF"), DataRow("DESTPIVA"), DataRow("DESTCOGNOME"), DataRow("DESTNOME"), DataRow("DESTDENOMINAZIONE"), DESTSESSO, NRdic)
+            ControllaDatiAnomalia(DataRow("DESTCF") & "", DataRow("DESTPIVA") & "", DataRow("DESTCOGNOME") & "", DataRow("DESTNOME") & "", DataRow("DESTDENOMINAZIONE") & "", DESTSESSO)
+            GeneraDichiarazione(DataRow("DESTCF") & "", DataRow("DESTPIVA") & "", DataRow("DESTCOGNOME") & "", DataRow("DESTNOME") & "", DataRow("DESTDENOMINAZIONE") & "", DESTSESSO, NRdic)
             ' Numbers are consecutive from the starting value. For example, start 5 with three
             ' selected rows gives 5, 6 and 7. There is no check here against numbers already in
             ' AB_MODELLO.

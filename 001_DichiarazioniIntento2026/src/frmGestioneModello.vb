@@ -173,6 +173,7 @@ Gestione_Errore:
 
                 If Not IsDBNull(R.Fields("INTCF").Value) Then txtINTCF.Text = R.Fields("INTCF").Value
             End If
+            R.Close()
         End If
 
         Exit Sub
@@ -363,7 +364,10 @@ Gestione_Errore:
             If Not R.EOF Then
                 ' Cancel leaves this window open and saves nothing more than SalvaDatiAnagrafici
                 ' already saved.
-                If frmSceltaModello.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+                If frmSceltaModello.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+                    R.Close()
+                    Exit Sub
+                End If
 
                 ' An empty RisultatoRicerca opens a new declaration (0). Otherwise it holds the
                 ' numeric identifier passed through CLng.

@@ -88,7 +88,7 @@ errori:
             If Not IsDBNull(rs.Fields("ABACO").Value) Then
                 Row("ABACO") = rs.Fields("ABACO").Value
             Else
-                Row("ABACO") = ""
+                Row("ABACO") = False
             End If
 
             Row.EndEdit()

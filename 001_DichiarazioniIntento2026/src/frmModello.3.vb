@@ -366,9 +366,9 @@ Errore:
         rs.Fields("Anomalia").Value = Anomalia
         lblAnomalia.Visible = Anomalia
 
-        ' The ID is copied back before Update, so later saves from this form update the same row
-        ' instead of adding another.
-        If lblID.Text = "0" Then lblID.Text = rs.Fields("ID").Value
+        ' The ID is copied back before Update, also when the stored row no longer existed and a new
+        ' one was added, so later saves from this form update the same row instead of adding another.
+        lblID.Text = rs.Fields("ID").Value
 
         rs.Update()
         rs.Close()

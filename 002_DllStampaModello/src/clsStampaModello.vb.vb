@@ -269,6 +269,9 @@ errore:
         ' the error.
         If GestioneERRORE(Err.Number, Err.Description, "InizioStampa", False) <> "N" Then Resume Next
         Cursor.Current = Cursors.Default
+        ' Closing the connection also closes the recordset opened on it.
+        If Not Base Is Nothing Then Base.Close()
+        Base = Nothing
 
     End Function
 
@@ -324,6 +327,7 @@ errore:
             System.Threading.Thread.Sleep(1000)
         Next
         PDFPrincipale.SaveDocument(NomeFile, False)
+        PDFPrincipale.Dispose()
 
 
         FrmL.Close()
@@ -373,6 +377,8 @@ errore:
         End If
 
         FileP.SaveDocument(ss, False)
+        ' A page that could not be saved is not queued, so there is no file to wait for or merge.
+        If Not System.IO.File.Exists(ss) Then Exit Sub
         ' The item text is the full temp path. StampaDefinitivamente reads it back to merge the
         ' pages in the order they were saved.
         Lis.Text = ss
@@ -422,6 +428,7 @@ errore:
         FileP.LoadDocument(PathModelli & "\1.pdf")
 
         SalvaFile(FileP)
+        FileP.Dispose()
 
     End Sub
 
@@ -508,6 +515,8 @@ errore:
         Graphics.AddToPageForeground(page)
 
         SalvaFile(FileP)
+        Graphics.Dispose()
+        FileP.Dispose()
     End Sub
     Public Sub CreaFoglio3(ByVal Dato() As String)
 
@@ -536,6 +545,8 @@ errore:
         ' Must follow all drawing and precede saving, as on page 2.
         Graphics.AddToPageForeground(page)
         SalvaFile(FileP)
+        Graphics.Dispose()
+        FileP.Dispose()
     End Sub
 
     ''' <summary>
@@ -575,6 +586,7 @@ errore:
             screenCoords1 = ConvertCoordinates(screenCoords, page, 96, 96)
 
             graph.DrawString(Testo, Tipo, TypeBrush, screenCoords1)
+            Tipo.Dispose()
 
 
         Catch ex As Exception

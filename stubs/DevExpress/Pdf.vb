@@ -46,6 +46,8 @@ Namespace Pdf
     End Class
 
     Public Class PdfDocumentProcessor
+        Implements IDisposable
+
         Private Documento As PdfSharp.Pdf.PdfDocument
 
         Public Sub LoadDocument(ByVal Percorso As String)
@@ -78,30 +80,40 @@ Namespace Pdf
             Documento.Options.CompressContentStreams = False
             Documento.Save(Percorso)
         End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If Documento IsNot Nothing Then Documento.Dispose()
+            Documento = Nothing
+        End Sub
     End Class
 
-    ''' <summary>Collects text and adds it to a page's content with AddToPageForeground.</summary>
+    ''' <summary>Collects text, with its font's name and size, and adds it to a page's content with AddToPageForeground.</summary>
     Public Class PdfGraphics
-        Private ReadOnly Testi As New List(Of Tuple(Of String, Font, Color, PointF))
+        Implements IDisposable
+
+        Private ReadOnly Testi As New List(Of Tuple(Of String, XFont, Color, PointF))
 
         Shared Sub New()
             If GlobalFontSettings.FontResolver Is Nothing Then GlobalFontSettings.FontResolver = New RisolutoreCaratteri()
         End Sub
 
         Public Sub DrawString(ByVal Testo As String, ByVal Carattere As Font, ByVal Pennello As SolidBrush, ByVal Punto As PointF)
-            Testi.Add(Tuple.Create(Testo, Carattere, Pennello.Color, Punto))
+            Testi.Add(Tuple.Create(Testo, New XFont(Carattere.Name, Carattere.SizeInPoints), Pennello.Color, Punto))
         End Sub
 
         Public Sub AddToPageForeground(ByVal Pagina As PdfPage)
             Using Grafica = XGraphics.FromPdfPage(Pagina.Pagina, XGraphicsPdfPageOptions.Append)
                 For Each Testo In Testi
                     If String.IsNullOrEmpty(Testo.Item1) Then Continue For
-                    Dim Carattere As New XFont(Testo.Item2.Name, Testo.Item2.SizeInPoints)
                     Dim Colore = Testo.Item3
-                    Grafica.DrawString(Testo.Item1, Carattere, New XSolidBrush(XColor.FromArgb(Colore.A, Colore.R, Colore.G, Colore.B)),
+                    Grafica.DrawString(Testo.Item1, Testo.Item2, New XSolidBrush(XColor.FromArgb(Colore.A, Colore.R, Colore.G, Colore.B)),
                                        Testo.Item4.X * 72 / 96, Testo.Item4.Y * 72 / 96, XStringFormats.TopLeft)
                 Next
             End Using
+            Testi.Clear()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
             Testi.Clear()
         End Sub
     End Class

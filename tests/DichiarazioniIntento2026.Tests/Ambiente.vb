@@ -287,6 +287,8 @@ Public Class Dialoghi
                                                               Azione.Invoke(Modulo)
                                                           Catch ex As Exception
                                                               If Eccezione Is Nothing Then Eccezione = ex
+                                                              ' Mono closes no disabled dialog, and the failed action may have left it so.
+                                                              Modulo.Enabled = True
                                                               Modulo.Close()
                                                           End Try
                                                       End Sub))

@@ -10,20 +10,26 @@ Public Class AziendeTest
     <Fact>
     Public Sub GestioneDichiarazione_ApreLAziendaScelta()
         SuUi(Sub()
-                 NuovoArchivio()
-                 NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                 Dim Codice = NuovaAzienda("RSSMRA85T10A562S", "ROSSI", "MARIO")
-                 Dim Elenco = Mostra(Of frmInputAzienda)()
-                 Seleziona(CType(Membro(Elenco, "GridControlAziende"), DataGridView), 1)
+                 Using D As New Dialoghi()
+                     NuovoArchivio()
+                     NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
+                     Dim Codice = NuovaAzienda("RSSMRA85T10A562S", "ROSSI", "MARIO")
+                     ' A company with no ABACO flag stored (NULL) opens as one without it.
+                     basModulo.Base.Execute("UPDATE AB_AZIENDE SET ABACO = NULL WHERE CodiceAz = '" & Codice & "'")
+                     Dim Elenco = Mostra(Of frmInputAzienda)()
+                     Seleziona(CType(Membro(Elenco, "GridControlAziende"), DataGridView), 1)
 
-                 Clicca(Elenco, "cmdGestioneModello")
+                     Clicca(Elenco, "cmdGestioneModello")
 
-                 Assert.True(Elenco.IsDisposed)
-                 Dim Dati = Aperto(Of frmGestioneModello)()
-                 Assert.Equal(Codice, basModulo.CodAnaAzienda)
-                 Assert.Equal("RSSMRA85T10A562S", Testo(Dati, "txtCF").Text)
-                 Assert.Equal("ROSSI", Testo(Dati, "txtCOGNOME").Text)
-                 Assert.True(CType(Membro(Dati, "optPersona1"), RadioButton).Checked)
+                     Assert.True(Elenco.IsDisposed)
+                     Dim Dati = Aperto(Of frmGestioneModello)()
+                     Assert.Equal(Codice, basModulo.CodAnaAzienda)
+                     Assert.False(basModulo.AziendaAbaco)
+                     Assert.Equal("RSSMRA85T10A562S", Testo(Dati, "txtCF").Text)
+                     Assert.Equal("ROSSI", Testo(Dati, "txtCOGNOME").Text)
+                     Assert.True(CType(Membro(Dati, "optPersona1"), RadioButton).Checked)
+                     Assert.Empty(D.Errori)
+                 End Using
              End Sub)
     End Sub
 

@@ -55,6 +55,12 @@ Public Class DichiarazioniTest
                      ClicRibbon(M, "BarButtonItemSalva")
                      Assert.Equal("7", Righe("SELECT NUMERO FROM AB_MODELLO").Single()("NUMERO"))
 
+                     ' The stored row is gone: the next save adds one row, and the one after updates it.
+                     basModulo.Base.Execute("DELETE FROM AB_MODELLO")
+                     ClicRibbon(M, "BarButtonItemSalva")
+                     ClicRibbon(M, "BarButtonItemSalva")
+                     Assert.Equal(CStr(Righe("SELECT * FROM AB_MODELLO").Single()("ID")), Testo(M, "lblID").Text)
+
                      D.Rispondi("No")
                      ClicRibbon(M, "BarButtonItemAziende")
                      Assert.Contains(D.Messaggi, Function(t) t.Contains("Salvo le modifiche?"))

@@ -170,11 +170,14 @@ Public Class ImportaTest
                      basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI VALUES ('01234567897', '01234567897', '', '', 'ALFA SRL', '')")
                      basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI VALUES ('RSSMRA85T10A562S', '', 'ROSSI', 'MARIO', '', 'M')")
                      basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI VALUES ('VRDGPP80A01F205X', '01234567897', 'VERDI', 'GIUSEPPE', '', 'M')")
+                     ' A recipient with no partita IVA, company name or sex stored (NULL) is generated with an anomaly.
+                     basModulo.Base.Execute("INSERT INTO ANA_DESTINATARI (DESTCF, DESTCOGNOME, DESTNOME) VALUES ('VRDLCU85A41F205Z', 'VERDI', 'LUCIA')")
                      D.Quando(Of frmGeneraModelliDaAnag)(Sub(f)
                                                              Dim Griglia = CType(Membro(f, "GridControlAnagrafiche"), DataGridView)
-                                                             Assert.Equal(3, Griglia.Rows.Count)
+                                                             Assert.Equal(4, Griglia.Rows.Count)
                                                              Griglia.Rows(1).Cells(0).Value = True
                                                              Griglia.Rows(2).Cells(0).Value = True
+                                                             Griglia.Rows(3).Cells(0).Value = True
                                                              Clicca(f, "cmdModello")
                                                              Assert.Equal("1", Testo(f, "txtNUMERO").Text)
                                                              DatiDichiarazione(f)
@@ -186,9 +189,10 @@ Public Class ImportaTest
                      Clicca(Elenco, "cmdModAutom")
 
                      Dim Generate = Righe("SELECT * FROM AB_MODELLO ORDER BY ID")
-                     Assert.Equal({"RSSMRA85T10A562S", "VRDGPP80A01F205X"}, Generate.Select(Function(r) CStr(r("DESTCF"))))
-                     Assert.Equal({"1", "2"}, Generate.Select(Function(r) CStr(r("NUMERO"))))
-                     Assert.Equal({True, False}, Generate.Select(Function(r) CBool(r("Anomalia"))))
+                     Assert.Equal({"RSSMRA85T10A562S", "VRDGPP80A01F205X", "VRDLCU85A41F205Z"}, Generate.Select(Function(r) CStr(r("DESTCF"))))
+                     Assert.Equal({"1", "2", "3"}, Generate.Select(Function(r) CStr(r("NUMERO"))))
+                     Assert.Equal({True, False, True}, Generate.Select(Function(r) CBool(r("Anomalia"))))
+                     Assert.Equal("", Generate(2)("DESTPIVA"))
                      Assert.Equal(5000.0, Generate(0)("IMPFINOACONCORRENZA"))
                      Assert.Contains(D.Messaggi, Function(t) t.Contains("Generazione dichiarazioni terminata."))
                      Assert.NotNull(Aperto(Of frmGestioneModello)())

@@ -111,6 +111,34 @@ Public Class StampaTest
     End Sub
 
     <Fact>
+    Public Sub Libreria_PagineNonSalvateNessunaStampa()
+        Dim Cartella = Path.Combine(Path.GetTempPath(), "stampa-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Cartella)
+        Dim Temp = Environment.GetEnvironmentVariable("TEMP")
+        Try
+            SuUi(Sub()
+                     Using D As New Dialoghi()
+                         NuovoArchivio()
+                         Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
+                         Dim ID = NuovaDichiarazione(Codice, "1")
+                         ' The pages go to a TEMP folder that does not exist: each save fails, and the user goes on.
+                         Environment.SetEnvironmentVariable("TEMP", Path.Combine(Cartella, "manca"))
+                         Dim Stampa As New clsStampaModello
+                         Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice)
+                         Stampa.StampaDefinitivamente("Modello", Cartella, False)
+
+                         Assert.Equal(3, D.Errori.Count)
+                         Assert.Contains(D.Messaggi, Function(t) t.Contains("Nessuna stampa creata"))
+                         Assert.Empty(Directory.GetFiles(Cartella))
+                     End Using
+                 End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("TEMP", Temp)
+            Directory.Delete(Cartella, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ConvertCoordinates_DaPuntiPdfA96DpiDallAlto()
         Dim Documento As New DevExpress.Pdf.PdfDocumentProcessor
         Documento.LoadDocument(Path.Combine(Pagine, "2.pdf"))
