@@ -287,7 +287,7 @@ Public Class Dialoghi
                                                               Azione.Invoke(Modulo)
                                                           Catch ex As Exception
                                                               If Eccezione Is Nothing Then Eccezione = ex
-                                                              ' Mono closes no disabled dialog, and the failed action may have left it so.
+                                                              ' Under Mono a dialog that the failed action left disabled does not close.
                                                               Modulo.Enabled = True
                                                               Modulo.Close()
                                                           End Try

@@ -20,62 +20,61 @@ Public Class StampaTest
         Return Testo.Take(Testo.Length - 1).ToArray()
     End Function
 
-    <Fact>
-    Public Sub Libreria_StampaTrePagineConIDatiDellaDichiarazione()
+    ''' <summary>Runs Azione on the forms' thread with a new empty folder, deleted afterwards.</summary>
+    Private Shared Sub ConCartella(ByVal Azione As Action(Of String))
         Dim Cartella = Path.Combine(Path.GetTempPath(), "stampa-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Cartella)
         Try
-            SuUi(Sub()
-                     Using D As New Dialoghi()
-                         NuovoArchivio()
-                         Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                         Dim ID = NuovaDichiarazione(Codice, "42", Importo:=1234.5)
-
-                         Dim Stampa As New clsStampaModello
-                         Assert.True(Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice))
-                         Stampa.StampaDefinitivamente("ROSSI-00042", Cartella, False)
-
-                         Dim Pdf = Path.Combine(Cartella, "ROSSI-00042.pdf")
-                         Dim Testo = TestoPdf(Pdf)
-                         Assert.Equal(3, Testo.Length)
-                         Assert.Equal("", Testo(0).Trim())
-                         Assert.Contains("01234567897", Testo(1))
-                         Assert.Contains("ALFA SRL", Testo(1))
-                         Assert.Contains("RSSMRA85T10A562S", Testo(1))
-                         Assert.Contains("1.234,50", Testo(1))
-                         Assert.Contains("X", Testo(2))
-                         Assert.Empty(D.Errori)
-                     End Using
-                 End Sub)
+            SuUi(Sub() Azione(Cartella))
         Finally
             Directory.Delete(Cartella, True)
         End Try
     End Sub
 
     <Fact>
-    Public Sub Libreria_IlTestoStaDoveLoMetteIlCodice()
-        Dim Cartella = Path.Combine(Path.GetTempPath(), "stampa-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Cartella)
-        Try
-            SuUi(Sub()
-                     NuovoArchivio()
-                     Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                     Dim ID = NuovaDichiarazione(Codice, "42")
-                     Dim Stampa As New clsStampaModello
-                     Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice)
-                     Stampa.StampaDefinitivamente("posizioni", Cartella, False)
+    Public Sub Libreria_StampaTrePagineConIDatiDellaDichiarazione()
+        ConCartella(Sub(Cartella)
+                        Using D As New Dialoghi()
+                            NuovoArchivio()
+                            Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
+                            Dim ID = NuovaDichiarazione(Codice, "42", Importo:=1234.5)
 
-                     ' The company CF is drawn at (120, 183) from the top left of page 2, in points.
-                     Dim Html = Path.Combine(Cartella, "posizioni.html")
-                     Process.Start("pdftotext", "-bbox -f 2 -l 2 """ & Path.Combine(Cartella, "posizioni.pdf") & """ """ & Html & """").WaitForExit()
-                     Dim Parola = File.ReadAllLines(Html).First(Function(r) r.Contains(">01234567897<"))
-                     Dim Valore = Function(Nome As String) Double.Parse(System.Text.RegularExpressions.Regex.Match(Parola, Nome & "=""([0-9.]+)""").Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
-                     Assert.InRange(Valore("xMin"), 119.0, 121.0)
-                     Assert.InRange(Valore("yMin"), 182.0, 186.0)
-                 End Sub)
-        Finally
-            Directory.Delete(Cartella, True)
-        End Try
+                            Dim Stampa As New clsStampaModello
+                            Assert.True(Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice))
+                            Stampa.StampaDefinitivamente("ROSSI-00042", Cartella, False)
+
+                            Dim Pdf = Path.Combine(Cartella, "ROSSI-00042.pdf")
+                            Dim Testo = TestoPdf(Pdf)
+                            Assert.Equal(3, Testo.Length)
+                            Assert.Equal("", Testo(0).Trim())
+                            Assert.Contains("01234567897", Testo(1))
+                            Assert.Contains("ALFA SRL", Testo(1))
+                            Assert.Contains("RSSMRA85T10A562S", Testo(1))
+                            Assert.Contains("1.234,50", Testo(1))
+                            Assert.Contains("X", Testo(2))
+                            Assert.Empty(D.Errori)
+                        End Using
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Libreria_IlTestoStaDoveLoMetteIlCodice()
+        ConCartella(Sub(Cartella)
+                        NuovoArchivio()
+                        Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
+                        Dim ID = NuovaDichiarazione(Codice, "42")
+                        Dim Stampa As New clsStampaModello
+                        Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice)
+                        Stampa.StampaDefinitivamente("posizioni", Cartella, False)
+
+                        ' The company CF is drawn at (120, 183) from the top left of page 2, in points.
+                        Dim Html = Path.Combine(Cartella, "posizioni.html")
+                        Process.Start("pdftotext", "-bbox -f 2 -l 2 """ & Path.Combine(Cartella, "posizioni.pdf") & """ """ & Html & """").WaitForExit()
+                        Dim Parola = File.ReadAllLines(Html).First(Function(r) r.Contains(">01234567897<"))
+                        Dim Valore = Function(Nome As String) Double.Parse(System.Text.RegularExpressions.Regex.Match(Parola, Nome & "=""([0-9.]+)""").Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
+                        Assert.InRange(Valore("xMin"), 119.0, 121.0)
+                        Assert.InRange(Valore("yMin"), 182.0, 186.0)
+                    End Sub)
     End Sub
 
     <Fact>
@@ -90,52 +89,40 @@ Public Class StampaTest
 
     <Fact>
     Public Sub Libreria_UnFileEsistenteDiventaUnaCopiaNumerata()
-        Dim Cartella = Path.Combine(Path.GetTempPath(), "stampa-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Cartella)
-        Try
-            SuUi(Sub()
-                     NuovoArchivio()
-                     Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                     Dim ID = NuovaDichiarazione(Codice, "1")
-                     For i = 1 To 3
-                         Dim Stampa As New clsStampaModello
-                         Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice)
-                         Stampa.StampaDefinitivamente("Modello", Cartella, False)
-                     Next
-                     Assert.Equal({"Modello- Copia(1).pdf", "Modello- Copia(2).pdf", "Modello.pdf"},
-                                  Directory.GetFiles(Cartella).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
-                 End Sub)
-        Finally
-            Directory.Delete(Cartella, True)
-        End Try
+        ConCartella(Sub(Cartella)
+                        NuovoArchivio()
+                        Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
+                        Dim ID = NuovaDichiarazione(Codice, "1")
+                        For i = 1 To 3
+                            Dim Stampa As New clsStampaModello
+                            Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice)
+                            Stampa.StampaDefinitivamente("Modello", Cartella, False)
+                        Next
+                        Assert.Equal({"Modello- Copia(1).pdf", "Modello- Copia(2).pdf", "Modello.pdf"},
+                                     Directory.GetFiles(Cartella).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub Libreria_PagineNonSalvateNessunaStampa()
-        Dim Cartella = Path.Combine(Path.GetTempPath(), "stampa-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Cartella)
-        Dim Temp = Environment.GetEnvironmentVariable("TEMP")
-        Try
-            SuUi(Sub()
-                     Using D As New Dialoghi()
-                         NuovoArchivio()
-                         Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
-                         Dim ID = NuovaDichiarazione(Codice, "1")
-                         ' The pages go to a TEMP folder that does not exist: each save fails, and the user goes on.
-                         Environment.SetEnvironmentVariable("TEMP", Path.Combine(Cartella, "manca"))
-                         Dim Stampa As New clsStampaModello
-                         Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice)
-                         Stampa.StampaDefinitivamente("Modello", Cartella, False)
+        ConCartella(Sub(Cartella)
+                        Using D As New Dialoghi()
+                            NuovoArchivio()
+                            Dim Codice = NuovaAzienda("01234567897", Denominazione:="ALFA SRL")
+                            Dim ID = NuovaDichiarazione(Codice, "1")
+                            ' The library, made while TEMP names a folder that does not exist, saves its pages there: each save fails, and the user goes on.
+                            Dim Temp = Environment.GetEnvironmentVariable("TEMP")
+                            Environment.SetEnvironmentVariable("TEMP", Path.Combine(Cartella, "manca"))
+                            Dim Stampa As New clsStampaModello
+                            Environment.SetEnvironmentVariable("TEMP", Temp)
+                            Stampa.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, Codice)
+                            Stampa.StampaDefinitivamente("Modello", Cartella, False)
 
-                         Assert.Equal(3, D.Errori.Count)
-                         Assert.Contains(D.Messaggi, Function(t) t.Contains("Nessuna stampa creata"))
-                         Assert.Empty(Directory.GetFiles(Cartella))
-                     End Using
-                 End Sub)
-        Finally
-            Environment.SetEnvironmentVariable("TEMP", Temp)
-            Directory.Delete(Cartella, True)
-        End Try
+                            Assert.Equal(3, D.Errori.Count)
+                            Assert.Contains(D.Messaggi, Function(t) t.Contains("Nessuna stampa creata"))
+                            Assert.Empty(Directory.GetFiles(Cartella))
+                        End Using
+                    End Sub)
     End Sub
 
     <Fact>
