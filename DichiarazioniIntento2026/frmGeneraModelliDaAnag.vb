@@ -106,14 +106,14 @@ Public Class frmGeneraModelliDaAnag
         BarEditItempgbTempo.EditValue = 0
         ' These are the rows ticked in the checkbox column. With no selection the loop is skipped,
         ' but the completion message still shows and the form closes.
-        Dim SelezionRows As Integer() = GridViewAnagrafiche.GetSelectedRows
-        pgbTempo.Maximum = SelezionRows.Length
+        Dim RigheSelezionate As Integer() = GridViewAnagrafiche.GetSelectedRows
+        pgbTempo.Maximum = RigheSelezionate.Length
         Dim DataRow As DataRowView
 
 
-        For i As Integer = 0 To SelezionRows.Length - 1
+        For i As Integer = 0 To RigheSelezionate.Length - 1
 
-            DataRow = GridViewAnagrafiche.GetRow(SelezionRows(i))
+            DataRow = GridViewAnagrafiche.GetRow(RigheSelezionate(i))
 
             Dim DESTSESSO As String = ""
 

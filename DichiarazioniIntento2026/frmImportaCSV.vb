@@ -55,7 +55,7 @@ Public Class frmImportaCSV
 
     Private Sub cmdGeneraFileEsempio_Click(sender As Object, e As EventArgs) Handles cmdGeneraFileEsempio.Click
         On Error GoTo ERR_cmdImportCSV
-        Dim FileXmlCSV As String = ""
+        Dim FileCSV As String = ""
 
         SaveFileDialogCSV.FileName = "AnaDest.csv"
         SaveFileDialogCSV.Title = "Crea file CSV"
@@ -63,17 +63,17 @@ Public Class frmImportaCSV
         If SaveFileDialogCSV.ShowDialog = System.Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         End If
-        FileXmlCSV = SaveFileDialogCSV.FileName
-        If FileXmlCSV = "" Then Exit Sub
+        FileCSV = SaveFileDialogCSV.FileName
+        If FileCSV = "" Then Exit Sub
 
         Me.Enabled = False
         Me.UseWaitCursor = True
 
-        If File.Exists(FileXmlCSV) Then Kill(FileXmlCSV)
+        If File.Exists(FileCSV) Then Kill(FileCSV)
 
         ' The sample holds only the six column titles. Importing it back needs the first-row
         ' exclusion checked.
-        Using objWriter As New StreamWriter(FileXmlCSV, False, System.Text.Encoding.UTF8)
+        Using objWriter As New StreamWriter(FileCSV, False, System.Text.Encoding.UTF8)
             objWriter.Write("1CodiceFiscale;")
             objWriter.Write("2PartitaIVA;")
             objWriter.Write("3Denominazione;")
@@ -282,9 +282,9 @@ ERR_cmdImporta:
         ' The form stays disabled after a successful save. Importa re-enables it after the loop.
         Me.Enabled = False
 
-        Dim tipoimpenogcalc As String = "1"
+        Dim TipoImpegno As String = "1"
         If optTIPO_IMPEGNO_2.Checked Then
-            tipoimpenogcalc = "2"
+            TipoImpegno = "2"
         End If
 
         Dim rs As Recordset = New Recordset
@@ -315,7 +315,7 @@ ERR_cmdImporta:
         ' Formatting to a short date and converting back drops the time part, so only the creation
         ' day is stored.
         rs.Fields("DATACREAZIONEMOD").Value = CDate(FormatDateTime(Now, DateFormat.ShortDate))
-        rs.Fields("TIPO_IMPEGNO").Value = tipoimpenogcalc
+        rs.Fields("TIPO_IMPEGNO").Value = TipoImpegno
         rs.Fields("POST0103").Value = False
         rs.Fields("ACQUISTI").Value = optACQUISTI.Checked
         rs.Fields("IMPORTAZIONI").Value = optIMPORTAZIONI.Checked

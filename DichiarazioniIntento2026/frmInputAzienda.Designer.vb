@@ -39,7 +39,7 @@ Partial Class frmInputAzienda
         Me.cmdIstruzioni_Ministeriali = New DevExpress.XtraEditors.SimpleButton()
         Me.cmdModAutom = New DevExpress.XtraEditors.SimpleButton()
         Me.cmdImport = New DevExpress.XtraEditors.SimpleButton()
-        Me.txtImportCEE = New DevExpress.XtraEditors.SimpleButton()
+        Me.cmdImportaFile = New DevExpress.XtraEditors.SimpleButton()
         Me.cmdTelematico = New DevExpress.XtraEditors.SimpleButton()
         Me.cmdEliminaAzienda = New DevExpress.XtraEditors.SimpleButton()
         Me.cmdCreaNuova = New DevExpress.XtraEditors.SimpleButton()
@@ -153,7 +153,7 @@ Partial Class frmInputAzienda
         Me.GroupControl2.Controls.Add(Me.cmdIstruzioni_Ministeriali)
         Me.GroupControl2.Controls.Add(Me.cmdModAutom)
         Me.GroupControl2.Controls.Add(Me.cmdImport)
-        Me.GroupControl2.Controls.Add(Me.txtImportCEE)
+        Me.GroupControl2.Controls.Add(Me.cmdImportaFile)
         Me.GroupControl2.Controls.Add(Me.cmdTelematico)
         Me.GroupControl2.Controls.Add(Me.cmdEliminaAzienda)
         Me.GroupControl2.Controls.Add(Me.cmdCreaNuova)
@@ -209,14 +209,14 @@ Partial Class frmInputAzienda
         Me.cmdImport.TabIndex = 0
         Me.cmdImport.Text = "&Importa anagrafiche" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "e genera dichiarazioni"
         '
-        'txtImportCEE
+        'cmdImportaFile
         '
-        Me.txtImportCEE.ImageOptions.SvgImage = CType(resources.GetObject("txtImportCEE.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
-        Me.txtImportCEE.Location = New System.Drawing.Point(346, 72)
-        Me.txtImportCEE.Name = "txtImportCEE"
-        Me.txtImportCEE.Size = New System.Drawing.Size(176, 48)
-        Me.txtImportCEE.TabIndex = 0
-        Me.txtImportCEE.Text = "Importa dichiarazione" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "da File Telematico "
+        Me.cmdImportaFile.ImageOptions.SvgImage = CType(resources.GetObject("cmdImportaFile.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.cmdImportaFile.Location = New System.Drawing.Point(346, 72)
+        Me.cmdImportaFile.Name = "cmdImportaFile"
+        Me.cmdImportaFile.Size = New System.Drawing.Size(176, 48)
+        Me.cmdImportaFile.TabIndex = 0
+        Me.cmdImportaFile.Text = "Importa dichiarazione" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "da File Telematico "
         '
         'cmdTelematico
         '
@@ -287,7 +287,7 @@ Partial Class frmInputAzienda
     Friend WithEvents cmdIstruzioni_Ministeriali As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdModAutom As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdImport As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents txtImportCEE As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdImportaFile As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdTelematico As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdEliminaAzienda As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdCreaNuova As DevExpress.XtraEditors.SimpleButton

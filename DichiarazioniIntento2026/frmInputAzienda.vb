@@ -209,7 +209,7 @@ errori:
     End Sub
 
     Private Sub txtImportCEE_Click(sender As Object, e As EventArgs) _
-        Handles txtImportCEE.Click
+        Handles cmdImportaFile.Click
         frmImportaFile.ShowDialog()
         ' The list is reloaded so the grid shows whatever the import changed.
         Call CaricaListaAziende()

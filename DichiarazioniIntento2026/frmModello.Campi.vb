@@ -198,7 +198,7 @@ Partial Public Class frmModello
 
     Private Sub cmdHelp_Click(sender As Object, e As EventArgs) Handles cmdHelp.Click
 
-        frmRicerca.CortruisciRicerca("Destinatari", "")
+        frmRicerca.CostruisciRicerca("Destinatari", "")
         frmRicerca.ShowDialog()
 
         ' An empty RisultatoRicerca means nothing was picked, and the fields keep their current

@@ -36,56 +36,56 @@ Partial Public Class frmModello
         lblANNODICHIARAZIONE.Text = 2026L
 
 
-        Dim RsAzioneda As New Recordset
+        Dim RsAzienda As New Recordset
 
         If Not CodAnaAzienda = "" Then
 
             ' Single quotes are doubled so a company code containing an apostrophe stays inside
             ' the SQL string literal.
-            RsAzioneda.Open("SELECT * FROM AB_AZIENDE WHERE CodiceAZ='" & Replace(CodAnaAzienda, "'", "''") & "'", Base, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
+            RsAzienda.Open("SELECT * FROM AB_AZIENDE WHERE CodiceAZ='" & Replace(CodAnaAzienda, "'", "''") & "'", Base, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
 
-            If RsAzioneda.EOF = False Then
+            If RsAzienda.EOF = False Then
 
-                If IsDBNull(RsAzioneda("CF").Value) = False Then lblCF.Text = RsAzioneda("CF").Value
+                If IsDBNull(RsAzienda("CF").Value) = False Then lblCF.Text = RsAzienda("CF").Value
 
-                If IsDBNull(RsAzioneda("PIVA").Value) = False Then lblPIVA.Text = RsAzioneda("PIVA").Value
+                If IsDBNull(RsAzienda("PIVA").Value) = False Then lblPIVA.Text = RsAzienda("PIVA").Value
 
-                If IsDBNull(RsAzioneda("Persona").Value) = False Then
+                If IsDBNull(RsAzienda("Persona").Value) = False Then
 
                     ' A true Persona flag means an individual, shown as surname and name with
                     ' birth data; otherwise only DENOMINAZIONE is shown. A NULL flag fills
                     ' neither.
-                    If RsAzioneda("Persona").Value Then
+                    If RsAzienda("Persona").Value Then
 
-                        If IsDBNull(RsAzioneda("COGNOME").Value) = False Then lblDenominazione.Text = RsAzioneda("COGNOME").Value
+                        If IsDBNull(RsAzienda("COGNOME").Value) = False Then lblDenominazione.Text = RsAzienda("COGNOME").Value
                         ' The name is appended after a space even when the surname was NULL,
                         ' giving a leading space.
-                        If IsDBNull(RsAzioneda("NOME").Value) = False Then lblDenominazione.Text = lblDenominazione.Text & " " & RsAzioneda("NOME").Value
-                        If IsDBNull(RsAzioneda("DATANASCITA").Value) = False Then lblDATANASCITA.Text = RsAzioneda("DATANASCITA").Value
-                        If IsDBNull(RsAzioneda("COMUNENASCITA").Value) = False Then lblCOMUNENASCITA.Text = RsAzioneda("COMUNENASCITA").Value
-                        If IsDBNull(RsAzioneda("PRNASCITA").Value) = False Then lblPRNASCITA.Text = RsAzioneda("PRNASCITA").Value
-                        If IsDBNull(RsAzioneda("SESSO").Value) = False Then lblSESSO.Text = RsAzioneda("SESSO").Value
+                        If IsDBNull(RsAzienda("NOME").Value) = False Then lblDenominazione.Text = lblDenominazione.Text & " " & RsAzienda("NOME").Value
+                        If IsDBNull(RsAzienda("DATANASCITA").Value) = False Then lblDATANASCITA.Text = RsAzienda("DATANASCITA").Value
+                        If IsDBNull(RsAzienda("COMUNENASCITA").Value) = False Then lblCOMUNENASCITA.Text = RsAzienda("COMUNENASCITA").Value
+                        If IsDBNull(RsAzienda("PRNASCITA").Value) = False Then lblPRNASCITA.Text = RsAzienda("PRNASCITA").Value
+                        If IsDBNull(RsAzienda("SESSO").Value) = False Then lblSESSO.Text = RsAzienda("SESSO").Value
 
                     Else
 
-                        If IsDBNull(RsAzioneda("DENOMINAZIONE").Value) = False Then lblDenominazione.Text = RsAzioneda("DENOMINAZIONE").Value
+                        If IsDBNull(RsAzienda("DENOMINAZIONE").Value) = False Then lblDenominazione.Text = RsAzienda("DENOMINAZIONE").Value
 
                     End If
 
                 End If
 
-                If IsDBNull(RsAzioneda("RCF").Value) = False Then lblRCF.Text = RsAzioneda("RCF").Value
-                If IsDBNull(RsAzioneda("RCODICECARICA").Value) = False Then lblRCODICECARICA.Text = RsAzioneda("RCODICECARICA").Value
-                If IsDBNull(RsAzioneda("RCFSOC").Value) = False Then lblRCFSOC.Text = RsAzioneda("RCFSOC").Value
-                If IsDBNull(RsAzioneda("RCOGNOME").Value) = False Then lblRDenominazione.Text = RsAzioneda("RCOGNOME").Value
-                If IsDBNull(RsAzioneda("RNOME").Value) = False Then lblRDenominazione.Text = lblRDenominazione.Text & " " & RsAzioneda("RNOME").Value
-                If IsDBNull(RsAzioneda("RSESSO").Value) = False Then lblRSESSO.Text = RsAzioneda("RSESSO").Value
-                If IsDBNull(RsAzioneda("RDATANASCITA").Value) = False Then lblRDATANASCITA.Text = RsAzioneda("RDATANASCITA").Value
-                If IsDBNull(RsAzioneda("RCOMUNENASCITA").Value) = False Then lblRCOMUNENASCITA.Text = RsAzioneda("RCOMUNENASCITA").Value
-                If IsDBNull(RsAzioneda("RPRNASCITA").Value) = False Then lblRPRNASCITA.Text = RsAzioneda("RPRNASCITA").Value
-                If IsDBNull(RsAzioneda("TEL").Value) = False Then lblTEL.Text = RsAzioneda("TEL").Value
-                If IsDBNull(RsAzioneda("EMAIL").Value) = False Then lblEMAIL.Text = RsAzioneda("EMAIL").Value
-                If IsDBNull(RsAzioneda("INTCF").Value) = False Then lblINTCF.Text = RsAzioneda("INTCF").Value
+                If IsDBNull(RsAzienda("RCF").Value) = False Then lblRCF.Text = RsAzienda("RCF").Value
+                If IsDBNull(RsAzienda("RCODICECARICA").Value) = False Then lblRCODICECARICA.Text = RsAzienda("RCODICECARICA").Value
+                If IsDBNull(RsAzienda("RCFSOC").Value) = False Then lblRCFSOC.Text = RsAzienda("RCFSOC").Value
+                If IsDBNull(RsAzienda("RCOGNOME").Value) = False Then lblRDenominazione.Text = RsAzienda("RCOGNOME").Value
+                If IsDBNull(RsAzienda("RNOME").Value) = False Then lblRDenominazione.Text = lblRDenominazione.Text & " " & RsAzienda("RNOME").Value
+                If IsDBNull(RsAzienda("RSESSO").Value) = False Then lblRSESSO.Text = RsAzienda("RSESSO").Value
+                If IsDBNull(RsAzienda("RDATANASCITA").Value) = False Then lblRDATANASCITA.Text = RsAzienda("RDATANASCITA").Value
+                If IsDBNull(RsAzienda("RCOMUNENASCITA").Value) = False Then lblRCOMUNENASCITA.Text = RsAzienda("RCOMUNENASCITA").Value
+                If IsDBNull(RsAzienda("RPRNASCITA").Value) = False Then lblRPRNASCITA.Text = RsAzienda("RPRNASCITA").Value
+                If IsDBNull(RsAzienda("TEL").Value) = False Then lblTEL.Text = RsAzienda("TEL").Value
+                If IsDBNull(RsAzienda("EMAIL").Value) = False Then lblEMAIL.Text = RsAzienda("EMAIL").Value
+                If IsDBNull(RsAzienda("INTCF").Value) = False Then lblINTCF.Text = RsAzienda("INTCF").Value
 
                 ' The status bar shows the same denomination built above, so it is empty when
                 ' neither branch filled it.
@@ -93,7 +93,7 @@ Partial Public Class frmModello
 
             End If
 
-            RsAzioneda.Close()
+            RsAzienda.Close()
 
         End If
 
@@ -130,7 +130,7 @@ errorGestione:
 
 
         Dim RsElencoModello As New Recordset
-        Dim RsAzioneda As New Recordset
+        Dim RsAzienda As New Recordset
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
         ' Set before the query so a new declaration shows today's date; a stored declaration

@@ -319,9 +319,9 @@ Errore:
         ' An existing creation date is kept. Only the first save stamps today's date, with the
         ' time part dropped.
         If IsDate(lblDATACREAZIONEMOD.Text) Then
-            rs.Fields("DATACREAZIONEMOD").Value = CDate(lblDATACREAZIONEMOD.Text) 'Restiruisce gg/mm/aaaa
+            rs.Fields("DATACREAZIONEMOD").Value = CDate(lblDATACREAZIONEMOD.Text) 'Restituisce gg/mm/aaaa
         Else
-            rs.Fields("DATACREAZIONEMOD").Value = CDate(FormatDateTime(Now, DateFormat.ShortDate)) 'Restiruisce gg/mm/aaaa
+            rs.Fields("DATACREAZIONEMOD").Value = CDate(FormatDateTime(Now, DateFormat.ShortDate)) 'Restituisce gg/mm/aaaa
         End If
         rs.Fields("TIPO_IMPEGNO").Value = TIPOIMPEGNO
         rs.Fields("POST0103").Value = False
@@ -444,8 +444,8 @@ Errore:
     End Sub
 
     Private Sub BarButtonItemInfo_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemInfo.ItemClick
-        Dim AA As New frmAbout
-        AA.ShowDialog()
+        Dim Informazioni As New frmAbout
+        Informazioni.ShowDialog()
     End Sub
 
     Private Sub BarButtonItemPDF_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemPDF.ItemClick
@@ -458,24 +458,24 @@ Errore:
                 If Not VersioneDemo() Then
                     Enabled = False
                     Cursor.Current = Cursors.WaitCursor
-                    Dim objClsInfo As New DllStampaModello.clsStampaModello
+                    Dim objStampa As New DllStampaModello.clsStampaModello
                     Cursor.Current = Cursors.WaitCursor
                     ' Page templates are taken from Modelli\Pagine under the parent of
                     ' CartellaDtb. For example, "C:\App\Dati" gives "C:\App\Modelli\Pagine".
                     Dim Libreria As String = Path.GetDirectoryName(CartellaDtb) & "\Modelli\Pagine"
-                    objClsInfo = New DllStampaModello.clsStampaModello
+                    objStampa = New DllStampaModello.clsStampaModello
                     SplashScreenManager1.ShowWaitForm()
                     Cursor.Current = Cursors.WaitCursor
                     ' The wait form is closed on both outcomes before any further window or
                     ' message is shown.
-                    If objClsInfo.IniziaStampa(Libreria, lblID.Text, ConnessioneVista, CodAnaAzienda) Then
+                    If objStampa.IniziaStampa(Libreria, lblID.Text, ConnessioneVista, CodAnaAzienda) Then
                         SplashScreenManager1.CloseWaitForm()
-                        objClsInfo.StampaDefinitivamente(Trim(txtDESTCF.Text), "", True)
+                        objStampa.StampaDefinitivamente(Trim(txtDESTCF.Text), "", True)
                     Else
                         SplashScreenManager1.CloseWaitForm()
                         MsgBox("Modelli non trovati", vbCritical, "Controllo:")
                     End If
-                    objClsInfo = Nothing
+                    objStampa = Nothing
                     Cursor.Current = Cursors.Default
                     Enabled = True
                 End If
@@ -484,8 +484,8 @@ Errore:
     End Sub
 
     Private Sub BarButtonItemAnagrafiche_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemAnagrafiche.ItemClick
-        Dim AA As New frmAnagrafiche
-        AA.Show()
+        Dim Anagrafiche As New frmAnagrafiche
+        Anagrafiche.Show()
     End Sub
 
 #End Region

@@ -12,7 +12,7 @@ Public Class frmRicerca
     ''' Accepts only "Modelli" or "Destinatari"; any other value leaves the form disabled and the
     ''' grid empty.
     ''' </summary>
-    Public Sub CortruisciRicerca(cTabellaRicerca As String, Optional cParametro As String = "")
+    Public Sub CostruisciRicerca(cTabellaRicerca As String, Optional cParametro As String = "")
         Dim RsTabella As New ADODB.Recordset
         Dim adapter As OleDb.OleDbDataAdapter
         Dim DS As DataSet

@@ -38,7 +38,7 @@ Public Class clsStampaModello
     ''' <summary>
     ''' Path is the template folder. Idc must be numeric and is matched together with CodiceAzienda.
     ''' </summary>
-    Public Function IniziaStampa(ByVal Path As String, ByVal Idc As String, ByVal ConnnessioneVista As String, ByVal CodiceAzienda As String) As Boolean
+    Public Function IniziaStampa(ByVal Path As String, ByVal Idc As String, ByVal ConnessioneVista As String, ByVal CodiceAzienda As String) As Boolean
         ' On any runtime error, GestioneERRORE decides. Unless it returns "N", execution resumes
         ' at the statement after the failing one, so one bad field does not stop the remaining
         ' ones.
@@ -53,7 +53,7 @@ Public Class clsStampaModello
         PDFPrincipale = Nothing
 
         PathModelli = Path
-        ApriDataBase(ConnnessioneVista)
+        ApriDataBase(ConnessioneVista)
 
         ' Each run starts with an empty page list, so temp files from an earlier run are not
         ' merged again.
@@ -280,20 +280,20 @@ errore:
                                      Optional StampaSingola As Boolean = False)
         On Error GoTo errore
         Dim p As New Process
-        Dim nn = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+        Dim CartellaDesktop = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         Dim I As Integer = 1
-        Dim ss As String = ""
-        Dim ff As String
-        Dim NomeFile2 As String = NomeFile
+        Dim NomeSenzaEstensione As String = ""
+        Dim CartellaFile As String
+        Dim NomeRichiesto As String = NomeFile
 
 
         If Len(NomeFile) = 0 Then
             ' With no name given, the file goes on the desktop.
-            NomeFile = nn & "\Modello_DI_2026.pdf"
+            NomeFile = CartellaDesktop & "\Modello_DI_2026.pdf"
         Else
             'SE NON COPIA L'UTENTE ALTRIMENTI SALVA NEL FILE INDICATO
             If CartellaDestinazioneSingoliFile = "" Then
-                NomeFile = nn & "\" & NomeFile & ".pdf"
+                NomeFile = CartellaDesktop & "\" & NomeFile & ".pdf"
             Else
                 ' A destination folder is used only when a file name is also given.
                 NomeFile = CartellaDestinazioneSingoliFile & "\" & NomeFile & ".pdf"
@@ -302,15 +302,15 @@ errore:
 
 
         '---ASSEGNAZIONE NOME FILE
-        NomeFile2 = NomeFile
+        NomeRichiesto = NomeFile
         ' The copy name is always built from the first target name, not from the last attempt. For
         ' example, Modello_DI_2026.pdf becomes Modello_DI_2026- Copia(1).pdf, then - Copia(2).pdf,
         ' until a free name is found.
         Do While System.IO.File.Exists(NomeFile)
-            ss = System.IO.Path.GetFileName(NomeFile2)
-            ss = Replace(ss, ".pdf", "")
-            ff = System.IO.Path.GetDirectoryName(NomeFile2) & "\"
-            NomeFile = ff & ss & "- Copia(" & I & ").pdf"
+            NomeSenzaEstensione = System.IO.Path.GetFileName(NomeRichiesto)
+            NomeSenzaEstensione = Replace(NomeSenzaEstensione, ".pdf", "")
+            CartellaFile = System.IO.Path.GetDirectoryName(NomeRichiesto) & "\"
+            NomeFile = CartellaFile & NomeSenzaEstensione & "- Copia(" & I & ").pdf"
             I = I + 1
         Loop
 
@@ -355,39 +355,39 @@ errore:
 
     Private Sub SalvaFile(ByVal FileP As PdfDocumentProcessor)
         On Error GoTo errore
-        Dim ss As String = ""
+        Dim NomeTemporaneo As String = ""
         Dim Lis As New System.Windows.Forms.ListViewItem
         Dim col As New System.Windows.Forms.ListViewItem.ListViewSubItem
 
         ' Builds the temp name from the current date and time with separators and spaces removed,
         ' so the name depends on the regional date format.
-        ss = Now
-        ss = Replace(ss, "/", "")
-        ss = Replace(ss, "\", "")
-        ss = Replace(ss, ":", "")
-        ss = Replace(ss, ".", "")
-        ss = Replace(ss, ".", "")
-        ss = Replace(ss, " ", "")
+        NomeTemporaneo = Now
+        NomeTemporaneo = Replace(NomeTemporaneo, "/", "")
+        NomeTemporaneo = Replace(NomeTemporaneo, "\", "")
+        NomeTemporaneo = Replace(NomeTemporaneo, ":", "")
+        NomeTemporaneo = Replace(NomeTemporaneo, ".", "")
+        NomeTemporaneo = Replace(NomeTemporaneo, ".", "")
+        NomeTemporaneo = Replace(NomeTemporaneo, " ", "")
 
-        ss = Trim(ss) & "PDF00.pdf"
-        ss = StrTmp & "\" & ss
+        NomeTemporaneo = Trim(NomeTemporaneo) & "PDF00.pdf"
+        NomeTemporaneo = StrTmp & "\" & NomeTemporaneo
 
-        If System.IO.File.Exists(ss) Then
-            Kill(ss)
+        If System.IO.File.Exists(NomeTemporaneo) Then
+            Kill(NomeTemporaneo)
         End If
 
-        FileP.SaveDocument(ss, False)
+        FileP.SaveDocument(NomeTemporaneo, False)
         ' A page that could not be saved is not queued, so there is no file to wait for or merge.
-        If Not System.IO.File.Exists(ss) Then Exit Sub
+        If Not System.IO.File.Exists(NomeTemporaneo) Then Exit Sub
         ' The item text is the full temp path. StampaDefinitivamente reads it back to merge the
         ' pages in the order they were saved.
-        Lis.Text = ss
+        Lis.Text = NomeTemporaneo
 
         ' Uses the count taken before the add, so the first page is numbered "000".
         col.Text = Format(FrmL.lstvLista.Items.Count, "000")
         Lis.SubItems.Add(col)
         FrmL.lstvLista.Items.Add(Lis)
-        Do While System.IO.File.Exists(ss) = False
+        Do While System.IO.File.Exists(NomeTemporaneo) = False
         Loop
 
         ' The temp file name only changes once per second, so this pause keeps the next page from

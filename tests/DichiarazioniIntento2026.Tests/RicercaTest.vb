@@ -24,7 +24,7 @@ Public Class RicercaTest
                                                  ClicRibbon(r, "cmdOk")
                                              End Sub)
                      Dim Ricerca As New frmRicerca
-                     Ricerca.CortruisciRicerca("Destinatari")
+                     Ricerca.CostruisciRicerca("Destinatari")
                      Ricerca.ShowDialog()
 
                      Assert.Equal({"C.F. Dest.", "P.IVA Dest.", "Cognome Dest.", "Nome Dest.", "Denominazione Dest.", "DESTSESSO"}, Colonne)
@@ -49,7 +49,7 @@ Public Class RicercaTest
                                                  Chiama(Griglia(r), "OnDoubleClick", EventArgs.Empty)
                                              End Sub)
                      Dim Ricerca As New frmRicerca
-                     Ricerca.CortruisciRicerca("Modelli")
+                     Ricerca.CostruisciRicerca("Modelli")
                      Ricerca.ShowDialog()
 
                      Assert.DoesNotContain("ID", Colonne)
@@ -62,7 +62,7 @@ Public Class RicercaTest
                  Using D As New Dialoghi()
                      D.Quando(Of frmRicerca)(Sub(r) ClicRibbon(r, "cmdCancel"))
                      Dim Ricerca As New frmRicerca
-                     Ricerca.CortruisciRicerca("Modelli")
+                     Ricerca.CostruisciRicerca("Modelli")
                      Ricerca.ShowDialog()
                      Assert.Equal("", basModulo.RisultatoRicerca)
                  End Using
@@ -81,7 +81,7 @@ Public Class RicercaTest
                                                          p.Close()
                                                      End Sub)
                      Dim Ricerca As New frmRicerca
-                     Ricerca.CortruisciRicerca("Destinatari")
+                     Ricerca.CostruisciRicerca("Destinatari")
                      Ricerca.Show()
                      ClicRibbon(Ricerca, "BarButtonItemStampa")
                      Assert.True(Anteprima)

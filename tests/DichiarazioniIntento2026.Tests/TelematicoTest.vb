@@ -8,7 +8,7 @@ Public Class TelematicoTest
     Private Shared Sub ImportaFile(ByVal D As Dialoghi, ByVal Percorso As String)
         D.Quando(Of frmImportaFile)(Sub(f) Clicca(f, "cmdImporta"))
         D.Quando(Function(f) f.Text = "Seleziona file telematico", Sub(f) ScegliFile(f, Percorso))
-        Clicca(Aperto(Of frmInputAzienda)(), "txtImportCEE")
+        Clicca(Aperto(Of frmInputAzienda)(), "cmdImportaFile")
     End Sub
 
     <Fact>
@@ -103,7 +103,7 @@ Public Class TelematicoTest
                                                      End Sub)
                          D.Quando(Function(f) f.Text = "Seleziona file telematico", Sub(f) ScegliFile(f, Percorso))
 
-                         Clicca(Aperto(Of frmInputAzienda)(), "txtImportCEE")
+                         Clicca(Aperto(Of frmInputAzienda)(), "cmdImportaFile")
 
                          Assert.Contains(D.Messaggi, Function(t) t.Contains("File non conforme: il record 2 è di 1899 caratteri invece di 1900"))
                          Assert.Empty(Righe("SELECT * FROM AB_AZIENDE"))
