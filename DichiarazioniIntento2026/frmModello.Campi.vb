@@ -9,7 +9,7 @@ Partial Public Class frmModello
         ' with no question and no follow-up form.
         If ControllaUscita = True Then
 
-            Select Case MsgBox("Salvo le modifiche?", MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton1, Me.Text)
+            Select Case MsgBox("Salvo le modifiche?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel + MsgBoxStyle.DefaultButton1, Me.Text)
                 Case MsgBoxResult.Yes
                     ' A failed ControllaDati cancels the close, so the form stays open with the
                     ' entered data and nothing is saved.

@@ -267,8 +267,8 @@ Errore:
 #Region "Salva"
     ''' <summary>
     ''' Writes the form to AB_MODELLO. A new row is added when lblID is "0" or the stored ID no
-    ''' longer exists; otherwise that row is updated. The open arguments 2 and 3 are a dynamic
-    ''' cursor with optimistic locking, so the recordset can be edited.
+    ''' longer exists; otherwise that row is updated, through a dynamic cursor with optimistic
+    ''' locking.
     ''' </summary>
     Private Sub Salva()
         On Error GoTo Errore
@@ -283,10 +283,10 @@ Errore:
         Dim rs As New ADODB.Recordset
 
         If lblID.Text = "0" Then
-            rs.Open("SELECT * FROM AB_MODELLO", Base, 2, 3)
+            rs.Open("SELECT * FROM AB_MODELLO", Base, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             rs.AddNew()
         Else
-            rs.Open("SELECT * FROM AB_MODELLO WHERE ID=" & CLng(lblID.Text) & "", Base, 2, 3)
+            rs.Open("SELECT * FROM AB_MODELLO WHERE ID=" & CLng(lblID.Text) & "", Base, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If rs.EOF Then
                 rs.AddNew()
             End If

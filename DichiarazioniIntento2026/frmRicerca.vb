@@ -25,10 +25,9 @@ Public Class frmRicerca
                 adapter = New OleDb.OleDbDataAdapter
                 DS = New DataSet
                 Cursor.Current = Cursors.WaitCursor
-                ' Quotes are doubled so the company code stays inside the SQL literal. Cursor 0
-                ' and lock 1 open a forward-only, read-only recordset, which is enough for a
-                ' one-time Fill.
-                RsTabella.Open("SELECT * FROM [AB_MODELLO] WHERE CodiceAZ='" & Replace(basModulo.CodAnaAzienda, "'", "''") & "'", basModulo.Base, 0, 1)
+                ' Quotes are doubled so the company code stays inside the SQL literal. A
+                ' forward-only, read-only recordset is enough for a one-time Fill.
+                RsTabella.Open("SELECT * FROM [AB_MODELLO] WHERE CodiceAZ='" & Replace(basModulo.CodAnaAzienda, "'", "''") & "'", basModulo.Base, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                 RiempiDaRecordset(DS, RsTabella, "AB_MODELLO")
                 GridControlRicerca.DataSource = DS
                 ' DataMember must match the table name given to Fill.
@@ -51,7 +50,7 @@ Public Class frmRicerca
                 adapter = New OleDb.OleDbDataAdapter
                 DS = New DataSet
                 ' Recipients are not filtered by company, unlike the saved declarations.
-                RsTabella.Open("SELECT * FROM [ANA_DESTINATARI] ORDER BY DESTCF", basModulo.Base, 0, 1)
+                RsTabella.Open("SELECT * FROM [ANA_DESTINATARI] ORDER BY DESTCF", basModulo.Base, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                 RiempiDaRecordset(DS, RsTabella, "ANA_DESTINATARI")
                 GridControlRicerca.DataSource = DS
                 GridControlRicerca.DataMember = "ANA_DESTINATARI"

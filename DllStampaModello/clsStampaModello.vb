@@ -109,7 +109,7 @@ Public Class clsStampaModello
                 '------APRO AZIENDA PER RICAVARNE DATI
                 Rec = New Adodb.Recordset
                 ' Single quotes are doubled so the company code stays inside the SQL string.
-                Rec.Open("SELECT * FROM AB_AZIENDE WHERE CodiceAz='" & Replace(CodiceAzienda, "'", "''") & "'", Base, 1, 1)
+                Rec.Open("SELECT * FROM AB_AZIENDE WHERE CodiceAz='" & Replace(CodiceAzienda, "'", "''") & "'", Base, Adodb.CursorTypeEnum.adOpenKeyset, Adodb.LockTypeEnum.adLockReadOnly)
                 If Rec.EOF = False Then
                     DatiDichFoglio2(5) = Rec.Fields("CF").Value
                     DatiDichFoglio2(6) = Rec.Fields("PIVA").Value
@@ -153,7 +153,7 @@ Public Class clsStampaModello
                 '------APRO MODELLO PER RICAVARNE DATI
                 Rec = New Adodb.Recordset
                 ' CLng fails on a non-numeric Idc, and the error goes to the handler.
-                Rec.Open("SELECT * FROM AB_MODELLO WHERE ID=" & CLng(Idc) & " AND CODICEAZ='" & Replace(CodiceAzienda, "'", "''") & "'", Base, 1, 1)
+                Rec.Open("SELECT * FROM AB_MODELLO WHERE ID=" & CLng(Idc) & " AND CODICEAZ='" & Replace(CodiceAzienda, "'", "''") & "'", Base, Adodb.CursorTypeEnum.adOpenKeyset, Adodb.LockTypeEnum.adLockReadOnly)
                 If Rec.EOF = False Then
                     DatiDichFoglio2(1) = Rec.Fields("numero").Value
                     DatiDichFoglio2(2) = Rec.Fields("anno").Value
