@@ -19,8 +19,6 @@ Public Class frmGeneraModelliDaAnag
 
     Private Sub RiempiListaAna()
 
-        Dim da As New OleDbDataAdapter
-
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
         Dim rs As New ADODB.Recordset

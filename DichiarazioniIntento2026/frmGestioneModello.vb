@@ -66,8 +66,6 @@ Gestione_Errore:
         On Error GoTo Gestione_Errore
 
         Dim CodiceCarica As String = ""
-        Dim RCF As String = "0"
-        Dim CodiceAz As String = "A"
 
         ' With no representative tax code, the charge code, surname, name and company tax code are
         ' blanked so they are not saved.

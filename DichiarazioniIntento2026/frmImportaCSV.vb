@@ -99,12 +99,9 @@ ERR_cmdImportCSV:
         Dim FileCSV As String
         Dim csvRighe As Long, csvColonne As Long
         Dim i As Long
-        Dim APPPATH As String = My.Application.Info.DirectoryPath & "\"
         Dim quantiCampi As Integer = 6
-        Dim NumImp As Long, Componente As String = "0"
         Dim csv As New Chilkat.Csv()
         Dim success As Boolean
-        Dim xNumeroFor As Long
         ' The starting number is read before the file is chosen. The Load event pre-fills it with
         ' the first free number.
         Dim Numero As Int64 = CLng(txtNUMERO.EditValue)
@@ -127,14 +124,9 @@ ERR_cmdImportCSV:
         Me.Enabled = False
         Me.UseWaitCursor = True
 
-        If optTipoImport2.Checked Then
-
-        End If
-
         BarStaticItemStato.Caption = "Importazioni dati ... Attendere."
 
         csvRighe = csv.NumRows
-        xNumeroFor = 0
         csvColonne = csv.NumColumns
 
         ' The column count must equal the six fields written by cmdGeneraFileEsempio_Click. Change
@@ -152,7 +144,6 @@ ERR_cmdImportCSV:
         stbTempo.Minimum = 0
         BarEditItemstbTempo.EditValue = 0
 
-        NumImp = 0
         For i = 0 To csvRighe - 1
             Dato(0) = "1"
             ' Separators are stripped before truncation, so the 16 and 11 character limits apply
@@ -197,8 +188,6 @@ ERR_cmdImportCSV:
 
                 GeneraDichiarazione(Dato(1), Dato(2), Dato(4), Dato(5), Dato(3), Dato(6), Numero)
                 Numero += 1
-            Else
-
             End If
 
             BarEditItemstbTempo.EditValue = BarEditItemstbTempo.EditValue + 1
@@ -488,14 +477,14 @@ ERR_ControllaDati:
         cmd.CommandText = "SELECT NUMERO FROM AB_MODELLO WHERE CodiceAz=?"
         cmd.Parameters.Append(cmd.CreateParameter("CodiceAz", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, CodAnaAzienda))
         rs.Open(cmd, , CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
-        ' id keeps its last value when NUMERO is null, which cannot raise the maximum. Non-numeric
-        ' values are skipped.
-        Dim id As String = CStr(0)
+        ' NumeroLetto keeps its last value when NUMERO is null, which cannot raise the maximum.
+        ' Non-numeric values are skipped.
+        Dim NumeroLetto As String = "0"
         Dim Numero As Integer = 0
         While Not rs.EOF
-            If Not IsDBNull(rs.Fields("NUMERO").Value) Then id = rs.Fields("NUMERO").Value
-            If IsNumeric(id) Then
-                If CInt(id) > Numero Then Numero = CInt(id)
+            If Not IsDBNull(rs.Fields("NUMERO").Value) Then NumeroLetto = rs.Fields("NUMERO").Value
+            If IsNumeric(NumeroLetto) Then
+                If CInt(NumeroLetto) > Numero Then Numero = CInt(NumeroLetto)
             End If
             rs.MoveNext()
         End While

@@ -29,7 +29,6 @@ errori:
     Private Sub CaricaListaAziende()
         On Error GoTo errori
         Dim rs As New Recordset
-        Dim rsAzDI As New Recordset
 
         ' The form stays disabled while the list loads and is enabled again only at the end.
         Cursor.Current = Cursors.WaitCursor
@@ -170,8 +169,6 @@ errori:
             Exit Sub
         End If
         DataRowView = CType(GridViewAziende.GetRow(Rows(0)), System.Data.DataRowView)
-        CodAnaC = ""
-        Denominazione = ""
         CodAnaC = DataRowView("CodiceAz")
         Denominazione = DataRowView("DENOMINAZIONE")
         ' vbDefaultButton2 makes No the default, so pressing Enter does not delete.

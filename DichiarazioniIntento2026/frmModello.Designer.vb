@@ -4,7 +4,6 @@ Partial Class frmModello
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmModello))
-        Dim SplashScreenManager1 As DevExpress.XtraSplashScreen.SplashScreenManager = New DevExpress.XtraSplashScreen.SplashScreenManager(Me, Nothing, True, True)
         Me.RibbonStatusBar = New DevExpress.XtraBars.Ribbon.RibbonStatusBar()
         Me.BarStaticItemAzienda = New DevExpress.XtraBars.BarStaticItem()
         Me.RibbonControl = New DevExpress.XtraBars.Ribbon.RibbonControl()
@@ -1514,7 +1513,6 @@ Partial Class frmModello
         'SplashScreenManager1
         '
         Me.SplashScreenManager1.ClosingDelay = 500
-        SplashScreenManager1.ClosingDelay = 500
         '
         'frmModello
         '

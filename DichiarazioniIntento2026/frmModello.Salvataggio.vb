@@ -463,7 +463,6 @@ Errore:
                     ' Page templates are taken from Modelli\Pagine under the parent of
                     ' CartellaDtb. For example, "C:\App\Dati" gives "C:\App\Modelli\Pagine".
                     Dim Libreria As String = Path.GetDirectoryName(CartellaDtb) & "\Modelli\Pagine"
-                    objStampa = New DllStampaModello.clsStampaModello
                     SplashScreenManager1.ShowWaitForm()
                     Cursor.Current = Cursors.WaitCursor
                     ' The wait form is closed on both outcomes before any further window or

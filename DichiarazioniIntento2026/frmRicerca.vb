@@ -14,7 +14,6 @@ Public Class frmRicerca
     ''' </summary>
     Public Sub CostruisciRicerca(cTabellaRicerca As String, Optional cParametro As String = "")
         Dim RsTabella As New ADODB.Recordset
-        Dim adapter As OleDb.OleDbDataAdapter
         Dim DS As DataSet
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -22,7 +21,6 @@ Public Class frmRicerca
         TabellaRicerca = cTabellaRicerca
         Select Case TabellaRicerca
             Case "Modelli"
-                adapter = New OleDb.OleDbDataAdapter
                 DS = New DataSet
                 Cursor.Current = Cursors.WaitCursor
                 ' Quotes are doubled so the company code stays inside the SQL literal. A
@@ -47,7 +45,6 @@ Public Class frmRicerca
                 Me.Enabled = True
 
             Case "Destinatari"
-                adapter = New OleDb.OleDbDataAdapter
                 DS = New DataSet
                 ' Recipients are not filtered by company, unlike the saved declarations.
                 RsTabella.Open("SELECT * FROM [ANA_DESTINATARI] ORDER BY DESTCF", basModulo.Base, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)

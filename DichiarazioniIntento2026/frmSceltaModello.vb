@@ -66,7 +66,7 @@ Public Class frmSceltaModello
             ' fail at EOF.
             Tabella.MoveLast()
             Tabella.MoveFirst()
-            pgbTempo.Maximum = CType(Tabella.RecordCount, Integer)
+            pgbTempo.Maximum = Tabella.RecordCount
         End If
         While Not Tabella.EOF
             Dim newRigaModello As DataRow
@@ -175,7 +175,6 @@ errElencaModelli:
 
         If VersioneDemo() Then Exit Sub
 
-        Dim CBF As New DllStampaModello.clsStampaModello
         ' The page components sit next to the database. With CartellaDtb "X\arch.mdb" this gives
         ' "X\Modelli\Pagine".
         Dim CartellaComponentiStampa As String = Path.GetDirectoryName(CartellaDtb) & "\Modelli\Pagine"
@@ -195,9 +194,8 @@ errElencaModelli:
         'definisco oggetti per la stampa
         Dim CSM As New DllStampaModello.clsStampaModello
         SplashScreenManager1.ShowWaitForm()
-        Dim iRecord As Integer = 0
         'svuoto comboboxprogressbar
-        pgbTempo.Maximum = iRecord
+        pgbTempo.Maximum = 0
         Dim i() As Integer
         Dim r As DataRowView
         i = GridViewListaModelli.GetSelectedRows

@@ -366,7 +366,6 @@ errore:
         NomeTemporaneo = Replace(NomeTemporaneo, "\", "")
         NomeTemporaneo = Replace(NomeTemporaneo, ":", "")
         NomeTemporaneo = Replace(NomeTemporaneo, ".", "")
-        NomeTemporaneo = Replace(NomeTemporaneo, ".", "")
         NomeTemporaneo = Replace(NomeTemporaneo, " ", "")
 
         NomeTemporaneo = Trim(NomeTemporaneo) & "PDF00.pdf"
@@ -567,7 +566,7 @@ errore:
         Return New PointF(toPointX, toPointY)
     End Function
 
-    Private Sub ScriviInPDF(ByVal xx As Single, ByVal yy As String, ByVal Testo As String,
+    Private Sub ScriviInPDF(ByVal xx As Single, ByVal yy As Single, ByVal Testo As String,
                             ByVal page As PdfPage, ByVal graph As PdfGraphics)
 
         Try
