@@ -1,4 +1,4 @@
-''' <summary>J18 the recipient registry form.</summary>
+''' <summary>The recipient registry form.</summary>
 Public Class AnagraficheTest
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J1 start, J2 company list, J19 instructions and help, J20 exit.</summary>
+''' <summary>The start, the company list, the instructions and help, the exit.</summary>
 Public Class AvvioTest
 
     ''' <summary>Runs a command and returns what it printed; fails when it does not end in time.</summary>

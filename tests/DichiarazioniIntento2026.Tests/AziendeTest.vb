@@ -1,6 +1,6 @@
 Imports DevExpress.XtraScheduler.UI
 
-''' <summary>J3 open, J4 create, J5 delete a company, J6 the company data form, and their rules.</summary>
+''' <summary>Opening, creating and deleting a company, the company data form, and their rules.</summary>
 Public Class AziendeTest
 
     Private Shared Function Testo(ByVal Modulo As Form, ByVal Nome As String) As TextBox

@@ -1,4 +1,4 @@
-''' <summary>J7 the declarations list, J9 the declaration form, and their rules.</summary>
+''' <summary>The declarations list, the declaration form, and their rules.</summary>
 Public Class DichiarazioniTest
 
     Private Shared Function Testo(ByVal Modulo As Form, ByVal Nome As String) As Control

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J13 the sample CSV, J14 the CSV import, J15 generation from the registry, and their rules.</summary>
+''' <summary>The sample CSV, the CSV import, generation from the registry, and their rules.</summary>
 Public Class ImportaTest
 
     Private Shared Function Testo(ByVal Modulo As Form, ByVal Nome As String) As Control

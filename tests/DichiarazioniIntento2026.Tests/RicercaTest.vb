@@ -1,4 +1,4 @@
-''' <summary>J12 the search dialog and J11 the about box.</summary>
+''' <summary>The search dialog and the about box.</summary>
 Public Class RicercaTest
 
     Private Shared Function Griglia(ByVal Ricerca As frmRicerca) As DataGridView

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.IO
 Imports DllStampaModello
 
-''' <summary>J21 the print library, J8 and J10 the print buttons, and the library's rules.</summary>
+''' <summary>The print library, the print buttons, and the library's rules.</summary>
 Public Class StampaTest
 
     Private Shared ReadOnly Property Pagine As String

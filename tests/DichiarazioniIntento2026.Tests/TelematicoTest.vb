@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J16 the telematic file written, J17 read back, and the file's rules.</summary>
+''' <summary>The telematic file written and read back, and the file's rules.</summary>
 Public Class TelematicoTest
 
     Private Shared ReadOnly CampiDichiarazione As String() = basTelematico.TracciatoB.Where(Function(c) c.Tabella = "AB_MODELLO").Select(Function(c) c.Nome).ToArray()
