@@ -7,14 +7,7 @@ Imports BaseGridLookUpEdit = DevExpress.XtraEditors.Repository.BaseGridLookUpEdi
 Partial Public Class frmModello
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    ''' <summary>
-    ''' Container for designer-created components. It stays Nothing until something assigns it, so
-    ''' any code that disposes it must check for Nothing first.
-    ''' </summary>
     Private components As System.ComponentModel.IContainer
-    ''' <summary>
-    ''' Private members are visible only inside frmModello, including its other Partial parts.
-    ''' </summary>
     Private WithEvents tabModello As DevExpress.XtraBars.Navigation.TabPane
     Private WithEvents UiTabPageDati As DevExpress.XtraBars.Navigation.TabNavigationPage
     Private WithEvents UiTabPageDichiarazione As DevExpress.XtraBars.Navigation.TabNavigationPage
@@ -33,10 +26,6 @@ Partial Public Class frmModello
     Private WithEvents txtDATAIMPEGNO As DevExpress.XtraEditors.TextEdit
     Private WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
     Private WithEvents GroupControl10 As DevExpress.XtraEditors.GroupControl
-    ''' <summary>
-    ''' A CheckEdit starts unchecked unless its state is set elsewhere. Code that reads it must
-    ''' treat unchecked as the default.
-    ''' </summary>
     Private WithEvents chkDOGANA As DevExpress.XtraEditors.CheckEdit
     Private WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
     Private WithEvents txtPROTOCOLLO2 As DevExpress.XtraEditors.TextEdit
@@ -44,10 +33,6 @@ Partial Public Class frmModello
     Private WithEvents chkINTEGRATIVA As DevExpress.XtraEditors.CheckEdit
     Private WithEvents grpDichiarazione As DevExpress.XtraEditors.GroupControl
     Private WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
-    ''' <summary>
-    ''' TextEdit controls hold text, not numbers. Amounts and dates entered here need parsing and
-    ''' validation before any calculation or export.
-    ''' </summary>
     Private WithEvents txtIMPFINOACONCORRENZA As DevExpress.XtraEditors.TextEdit
     Private WithEvents txtIMPOPERAZIONE As DevExpress.XtraEditors.TextEdit
     Private WithEvents txtDESCRIZIONEMERCE As DevExpress.XtraEditors.TextEdit
@@ -66,10 +51,6 @@ Partial Public Class frmModello
     Private WithEvents chkDICIVAPRESENTATA As DevExpress.XtraEditors.CheckEdit
     Private WithEvents grpQA1 As DevExpress.XtraEditors.GroupControl
 
-    ''' <summary>
-    ''' Boolean fields start as False on every new instance of the form. They stay False until code
-    ''' in this class sets them.
-    ''' </summary>
     Private ControllaUscita As Boolean
     Private Anomalia As Boolean
     Private InviaFile As Boolean
