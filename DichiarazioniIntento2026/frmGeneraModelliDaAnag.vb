@@ -1,7 +1,6 @@
 Imports System
 Imports System.Data
 Imports ADODB
-Imports System.Data.OleDb
 Imports System.ComponentModel
 
 Public Class frmGeneraModelliDaAnag
